@@ -1,0 +1,131 @@
+Namespace My
+
+  <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
+   Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "8.0.0.0"), _
+   Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+  Partial Friend NotInheritable Class MySettings
+    Inherits Global.System.Configuration.ApplicationSettingsBase
+
+    Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings), MySettings)
+
+#Region "My.Settings Auto-Save Functionality"
+#If _MyType = "WindowsForms" Then
+    Private Shared addedHandler As Boolean
+
+    Private Shared addedHandlerLockObject As New Object
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+      If My.Application.SaveMySettingsOnExit Then
+        My.Settings.Save()
+      End If
+    End Sub
+#End If
+#End Region
+
+    Public Shared ReadOnly Property [Default]() As MySettings
+      Get
+
+#If _MyType = "WindowsForms" Then
+        If Not addedHandler Then
+          SyncLock addedHandlerLockObject
+            If Not addedHandler Then
+              AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+              addedHandler = True
+            End If
+          End SyncLock
+        End If
+#End If
+        Return defaultInstance
+      End Get
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("0, 0")> _
+    Public Property Pos() As Global.System.Drawing.Point
+      Get
+        Return CType(Me("Pos"), Global.System.Drawing.Point)
+      End Get
+      Set(ByVal value As Global.System.Drawing.Point)
+        Me("Pos") = value
+      End Set
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("0, 0")> _
+    Public Property mPos() As Global.System.Drawing.Point
+      Get
+        Return CType(Me("mPos"), Global.System.Drawing.Point)
+      End Get
+      Set(ByVal value As Global.System.Drawing.Point)
+        Me("mPos") = value
+      End Set
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("30, 50")> _
+    Public Property sPos() As Global.System.Drawing.Point
+      Get
+        Return CType(Me("sPos"), Global.System.Drawing.Point)
+      End Get
+      Set(ByVal value As Global.System.Drawing.Point)
+        Me("sPos") = value
+      End Set
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("0, 17")> _
+    Public Property blkPos() As Global.System.Drawing.Point
+      Get
+        Return CType(Me("blkPos"), Global.System.Drawing.Point)
+      End Get
+      Set(ByVal value As Global.System.Drawing.Point)
+        Me("blkPos") = value
+      End Set
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("30, 50")> _
+    Public Property selectPos() As Global.System.Drawing.Point
+      Get
+        Return CType(Me("selectPos"), Global.System.Drawing.Point)
+      End Get
+      Set(ByVal value As Global.System.Drawing.Point)
+        Me("selectPos") = value
+      End Set
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("2, 708")> _
+    Public Property StatusBar() As Global.System.Drawing.Point
+      Get
+        Return CType(Me("StatusBar"), Global.System.Drawing.Point)
+      End Get
+      Set(ByVal value As Global.System.Drawing.Point)
+        Me("StatusBar") = value
+      End Set
+    End Property
+  End Class
+End Namespace
+
+Namespace My
+  
+  <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+   Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+   Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+  Friend Module MySettingsProperty
+    
+    <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+    Friend ReadOnly Property Settings() As Global.TORVANIX.My.MySettings
+      Get
+        Return Global.TORVANIX.My.MySettings.Default
+      End Get
+    End Property
+  End Module
+End Namespace
