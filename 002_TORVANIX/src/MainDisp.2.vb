@@ -5,7 +5,15 @@ Partial Public Class MainDisp
 
 #Region "グローバル変数"
     '--ボタンコントロール
+    ' Trace k's check box, colour button, value label, unit label and log box, in parallel lists.
+    Friend chkPaintArr As New List(Of CheckBox)
+    Friend btnPaintArr As New List(Of Button)
+    Friend lblPaintVArr As New List(Of Label)
+    Friend lblPaintTArr As New List(Of Label)
+    Friend chkLogArr As New List(Of CheckBox)
     '--Tabコントロール管理
+    ' The poll timer: Timer_Tick runs on a pool thread.
+    Friend mTimer As System.Threading.Timer
 #End Region
 
 #Region "初期処理"
@@ -179,6 +187,31 @@ Partial Public Class MainDisp
 
 #Region "コントロール作成"
     ''' <summary>
+    ''' True for the items 1 to 138 that have a button, value label and unit label.
+    ''' </summary>
+    Friend Function btnChk(ByVal nKmk As Integer) As Boolean
+        Select Case nKmk
+            Case 59, 60, 61, 68, 74, 93 To 97, 120
+                Return False
+            Case 1 To 138
+                Return True
+        End Select
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Shows or hides trace k of the compare group: its check box, colour button, value and unit
+    ''' labels, and its log box.
+    ''' </summary>
+    Friend Sub HikakuGrp(ByVal k As Integer, ByVal Show As Boolean)
+        chkPaintArr(k).Visible = Show
+        btnPaintArr(k).Visible = Show
+        lblPaintVArr(k).Visible = Show
+        lblPaintTArr(k).Visible = Show
+        chkLogArr(k).Visible = Show
+    End Sub
+
+    ''' <summary>
     ''' uct(Graph要素)展開
     ''' </summary>
     ''' <remarks></remarks>
@@ -211,7 +244,7 @@ Partial Public Class MainDisp
     ''' <remarks></remarks>
     Private Sub uctParaSet()
         '上下限値設定
-        uct(0) = CSng(ChartSH)
+        uct.UpScale(0) = CSng(ChartSH)
         uct.DnScale(0) = CSng(ChartSL)
         uct.Toubun(0) = CInt(ChartToubun)
         uct.FullTime(0) = CInt(ChartFulltime)

@@ -757,4 +757,46 @@ NextCHGMAX: Next
 
         KeihouHaniChk = strRtn
     End Function
+    ''' <summary>
+    ''' Range text of item nKmk for the setting dialogs, leaving the range in OCK.SHI. A choice item
+    ''' gives its name and its last choice as the upper limit; the alarm values 14 to 17 and 75 to
+    ''' 78 take KeihouHaniChk's range; SV and the values on its scale take the scaling range, the
+    ''' scaling limits the sensor's range, and the other numbers their own.
+    ''' </summary>
+    Friend Function MakeHani(ByVal nKmk As Short) As String
+        Dim nLo, nHi, iTen As Short
+        HaniGet(nKmk, nLo, nHi)
+        If RollRight(Com_Sbt(nKmk) And &H1F00, 8) <> 0 Then
+            OCK.SHI.下限設定 = 0
+            OCK.SHI.上限設定 = nHi
+            OCK.SHI.小数点設定用 = 0
+            Return BtnSets(nKmk).Text
+        End If
+        iTen = TenChk(nKmk)
+        Select Case nKmk
+            Case 14 To 17
+                Return KeihouHaniChk(1, nKmk, iTen, arrTen(iTen))
+            Case 75 To 78
+                Return KeihouHaniChk(2, nKmk, iTen, arrTen(iTen))
+            Case 1, 32 To 34, 127, 128
+                nLo = DataRD(24) : nHi = DataRD(23)
+            Case 62
+                nLo = DataRD(85) : nHi = DataRD(84)
+            Case 23, 24
+                SensorGet(OCK.UDS1.センサ, nLo, nHi, iTen)
+                iTen = OCK.UDS1.小数点
+            Case 84, 85
+                SensorGet(OCK.UDS2.センサ, nLo, nHi, iTen)
+                iTen = OCK.UDS2.小数点
+        End Select
+        OCK.SHI.小数点設定用 = iTen
+        If (Com_Sbt(nKmk) And &H80) <> 0 Then
+            OCK.SHI.下限設定 = nLo
+            OCK.SHI.上限設定 = nHi
+            Return MakeText(nKmk, nLo, False) & " " & My.Resources.uctmsg005 & " " & MakeText(nKmk, nHi, False)
+        End If
+        OCK.SHI.下限設定 = nLo / 10 ^ iTen
+        OCK.SHI.上限設定 = nHi / 10 ^ iTen
+        Return Format(OCK.SHI.下限設定, arrTen(iTen)) & " " & My.Resources.uctmsg005 & " " & Format(OCK.SHI.上限設定, arrTen(iTen))
+    End Function
 End Class
