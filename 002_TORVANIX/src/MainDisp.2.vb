@@ -23,7 +23,7 @@ Partial Public Class MainDisp
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub MainDisp_Load(sender As Object, e As EventArgs)
+    Private Sub MainDisp_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Form作成処理
         mTimer = New System.Threading.Timer(AddressOf Timer_Tick, Nothing, Timeout.Infinite, 100)
         ' Layout is suspended while several hundred controls are added, and resumed at the end of
@@ -313,7 +313,7 @@ Partial Public Class MainDisp
     ''' Graph要素書き込み終了処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub uct_PaintFinish(ByVal Status As Boolean)
+    Private Sub uct_PaintFinish(ByVal Status As Boolean) Handles uct.PaintFinish
         Application.UseWaitCursor = False
         ' Bit 64 marks a paint in progress. PaintStart sets it and only this handler clears it,
         ' together with the wait cursor.
@@ -327,7 +327,7 @@ Partial Public Class MainDisp
     ''' Graph要素書き込み開始　
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub uct_PaintStart(ByVal Status As Boolean)
+    Private Sub uct_PaintStart(ByVal Status As Boolean) Handles uct.PaintStart
         Application.UseWaitCursor = True
         UctPStat = UctPStat Or 64
     End Sub
@@ -337,7 +337,7 @@ Partial Public Class MainDisp
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub uct_PaintImg(ByVal ShowPage As Integer, ByVal NowPage As Integer,
-                             ByVal uctNo As Integer, Optional ByVal Threadp As Boolean = False)
+                             ByVal uctNo As Integer, Optional ByVal Threadp As Boolean = False) Handles uct.PaintImg
         ' Notifications with Threadp True only set bit 1 and leave the chart timer alone.
         UctPStat = UctPStat Or 1
         If Threadp = False Then
@@ -355,7 +355,7 @@ Partial Public Class MainDisp
     ''' グラフ軸再計算処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Timer_Chart_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_Chart_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_Chart.Tick
         ' Bit 1024 asks for one axis recalculation. While it keeps being set, the timer keeps
         ' running as long as bit 128 is still set.
         If (UctPStat And 1024) <> 0 Then
