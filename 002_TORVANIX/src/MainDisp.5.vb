@@ -279,7 +279,7 @@ Partial Public Class MainDisp
         Return False
     End Function
     Public Sub Cmd_ONLINE_Click(ByVal sender As System.Object, _
-        ByVal e As System.EventArgs)
+        ByVal e As System.EventArgs) Handles Cmd_ONLINE.Click
 
         Dim nCOM As Integer
         Dim nWork As Integer
@@ -331,6 +331,7 @@ Partial Public Class MainDisp
             Lbl_STANDBY.BackColor = Color.White
             Menu_Comm.Enabled = True
             Menu_Change.Enabled = True
+            StatusZyoutai.Text = msg004
         Else
             System.Windows.Forms.Application.UseWaitCursor = True
 
@@ -358,5 +359,16 @@ Partial Public Class MainDisp
             End If
         Next
 
+    End Sub
+
+    ''' <summary>
+    ''' Searches for the unit on request (standby only) and keeps the line settings it finds.
+    ''' </summary>
+    Private Sub Menu_Comm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Comm.Click
+        If ComSearch() Then
+            MsgBox(msg025 & vbCrLf & lbl_statusProtocol.Text & "  " & lbl_statusCom.Text & "  " & lbl_statusSpeed.Text & "  " & lbl_statusParity.Text & "  " & lbl_statusAdr.Text, MsgBoxStyle.Information, mbox008)
+        Else
+            MsgBox(msg010, MsgBoxStyle.Exclamation, mbox008)
+        End If
     End Sub
 End Class

@@ -15,7 +15,7 @@ namespace StdCommStub
     public class StdCommControl : Lannoto.STDComm, IConnectionPointContainer
     {
         private readonly EventPoint events = new EventPoint();
-        private Unit unit;
+        private bool open;
 
         public short SelectProtocol { get; set; }
         public string Port { get; set; } = "COM1";
@@ -31,13 +31,13 @@ namespace StdCommStub
         /// <summary>Opens the port; only the port the unit is on exists.</summary>
         public bool PortOpen()
         {
-            unit = Unit.OnPort(Port);
-            return unit != null;
+            open = Unit.OnPort(Port) != null;
+            return open;
         }
 
         public void PortClose()
         {
-            unit = null;
+            open = false;
         }
 
         public void RecvBufClear()
@@ -54,8 +54,9 @@ namespace StdCommStub
         /// </summary>
         public string RWcomm(string sAdr, string sSub, string sCmd, string sKmk, string sData, short Rtry, string Dtnum, string Bnum)
         {
-            if (unit == null) throw LineError(8018, "The port is not open.");
-            if (!unit.IsOn(Port)) { unit = null; throw LineError(8021, "The device on " + Port + " is gone."); }
+            if (!open) throw LineError(8018, "The port is not open.");
+            Unit unit = Unit.OnPort(Port);
+            if (unit == null) { open = false; throw LineError(8021, "The device on " + Port + " is gone."); }
             byte[] request = Frame(sAdr, sSub, sCmd, sKmk, sData, Dtnum);
             for (int attempt = 1; attempt <= Math.Max((short)1, Rtry); attempt++)
             {

@@ -33,7 +33,7 @@ namespace StdCommStub
             }
         }
 
-        /// <summary>The unit when it sits on this port, else null.</summary>
+        /// <summary>The unit when it sits on this port, else null; a changed settings file is read again.</summary>
         public static Unit OnPort(string port)
         {
             lock (Gate)
@@ -41,21 +41,8 @@ namespace StdCommStub
                 string file = SettingsPath;
                 if (!File.Exists(file)) return null;
                 if (current == null || current.path != file || current.stamp != File.GetLastWriteTimeUtc(file)) current = Load(file);
-                return current.IsOn(port) ? current : null;
+                return string.Equals(current.Setting("port"), port, StringComparison.OrdinalIgnoreCase) ? current : null;
             }
-        }
-
-        public bool IsOn(string port)
-        {
-            lock (Gate)
-            {
-                return ReferenceEquals(this, current) && !Changed() && string.Equals(Setting("port"), port, StringComparison.OrdinalIgnoreCase);
-            }
-        }
-
-        private bool Changed()
-        {
-            return !File.Exists(path) || File.GetLastWriteTimeUtc(path) != stamp;
         }
 
         private string Setting(string key)
