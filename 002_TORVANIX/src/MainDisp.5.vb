@@ -90,6 +90,7 @@ Partial Public Class MainDisp
                 If My.Settings.sPos.X < 0 OrElse My.Settings.sPos.Y < 0 Then My.Settings.sPos = New System.Drawing.Point(30, 50)
 
                 ' The dialog is modeless, so this handler returns at once.
+                AddHandler mgSet.FormClosed, AddressOf SetChange
                 mgSet.Show()
 
                 Exit Sub
@@ -105,6 +106,7 @@ Partial Public Class MainDisp
                 '前回位置の呼び出し
                 If My.Settings.selectPos.X < 0 OrElse My.Settings.selectPos.Y < 0 Then My.Settings.selectPos = New System.Drawing.Point(30, 50)
 
+                AddHandler SelectWin.FormClosed, AddressOf SetChange
                 SelectWin.Show()
                 Exit Sub
         End Select

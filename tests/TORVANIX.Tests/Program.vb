@@ -47,6 +47,26 @@ Friend Module Program
         Next
     End Sub
 
+    ''' <summary>Starts the program and goes online with the unit stand-in at its default settings.</summary>
+    Friend Function StartOnline(ByVal ParamArray unit() As String) As MainDisp
+        PlaceUnit(unit)
+        Dim disp As MainDisp = StartMain(Nothing)
+        disp.Cmd_ONLINE.PerformClick()
+        Assert.True(WaitFor(Function() CommState = CState.DOMONITOR))
+        Return disp
+    End Function
+
+    ''' <summary>The open dialog of type T, once a parameter button has opened it.</summary>
+    Friend Function Dialog(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>The value the unit stand-in holds for item n, read past the program.</summary>
+    Friend Function UnitValue(ByVal n As Integer) As Short
+        Dim reply As String = Sendcomm.SendDT(OCK.Sdt.strAdr, OCK.Sdt.strSub, OCK.Sdt.strCommand.Read, Com_Kmk(n), "", 1, OCK.Sdt.strDatanum)
+        Return CShort(Val("&H" & WCLCom.GetNData(reply)))
+    End Function
+
     ''' <summary>Back to standby when online, then the window closed without the exit question.</summary>
     Friend Sub StopMain(ByVal disp As MainDisp)
         If (MonStat And &H8) <> 0 Then disp.Cmd_ONLINE.PerformClick()
