@@ -242,7 +242,7 @@ Partial Public Class MainDisp
     ''' uctの初期化処理
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub uctParaSet()
+    Friend Sub uctParaSet()
         '上下限値設定
         uct.UpScale(0) = CSng(ChartSH)
         uct.DnScale(0) = CSng(ChartSL)

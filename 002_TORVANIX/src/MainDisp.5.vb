@@ -114,7 +114,7 @@ Partial Public Class MainDisp
     End Sub
 
     Private Sub MainDisp_FormClosing(ByVal sender As Object, _
-    ByVal e As FormClosingEventArgs)
+    ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         Dim resources As ComponentResourceManager = New ComponentResourceManager(GetType(MainDisp))
         '処理中は閉じることが出来ない
         If MonStat And &H100 Then Exit Sub
@@ -132,13 +132,29 @@ Partial Public Class MainDisp
         mgBox.Owner = Me
         ' lblKmk tells the callers apart: 4 here and 3 in ChartStateChk.
         mgBox.lblKmk.Text = CStr(4)
+        AddHandler mgBox.FormClosed, AddressOf ExitChk
         mgBox.Message(MesMenu, MessageBoxButtons.YesNo, MessageBoxIcon.Question, msg002)
         ' Every close that gets this far is cancelled, and the window stays open behind the
         ' question box.
         e.Cancel = True
     End Sub
 
-    Private Sub Menu_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' The exit question's answer (MsgStat &amp;H480, &amp;H100 for Yes): Yes stops the polling,
+    ''' closes the port, saves the chart settings and closes every form, which ends the program.
+    ''' </summary>
+    Private Sub ExitChk(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If (MsgStat And &H580) <> &H580 Then Exit Sub
+        MonStat = (MonStat Or &H100) And Not &H8
+        mTimer.Change(Timeout.Infinite, Timeout.Infinite)
+        WCLCom.PortClose()
+        ComStat = ComStat And Not &H5
+        SaveChartDT()
+        Opening.Close()
+        Me.Close()
+    End Sub
+
+    Private Sub Menu_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Exit.Click
 
         Me.Close()
 

@@ -322,7 +322,7 @@ Partial Public Class MainDisp
     End Sub
 
     '   SAVE
-    Private Sub Menu_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Save.Click
         Dim SaveFileDialog1 As New SaveFileDialog()
         Dim dret As Short
         Dim AttPick As FileAttribute
@@ -423,7 +423,7 @@ Partial Public Class MainDisp
     End Sub
 
     '   LOAD
-    Private Sub Menu_Load_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Menu_Load_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Load.Click
         Dim OpenFileDialog1 As New OpenFileDialog()
         Dim ex As Exception
         With OpenFileDialog1
