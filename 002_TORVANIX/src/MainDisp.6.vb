@@ -448,4 +448,51 @@ Partial Public Class MainDisp
 
     End Sub
 
+    '   UPLOAD
+    ''' <summary>Reads all settings from the unit (online only) and shows them.</summary>
+    Private Sub Menu_Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Upload.Click
+        If (MonStat And &H8) = 0 Then
+            MsgBox(My.Resources.msg030, MsgBoxStyle.Exclamation, My.Resources.mbox008)
+            Exit Sub
+        End If
+        PollHold(True)
+        rptReadMsg.Clear()
+        Try
+            ReadUnit()
+        Finally
+            PollHold(False)
+        End Try
+        ScreenRefresh()
+        ErrReport()
+    End Sub
+
+    '   DOWNLOAD
+    ''' <summary>
+    ''' Writes all of DataRD to the unit (online only). Options of the unit that differ from those
+    ''' in DataRD are told first; the items the unit refuses end up in the error report.
+    ''' </summary>
+    Private Sub Menu_Down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_Down.Click
+        If (MonStat And &H8) = 0 Then
+            MsgBox(My.Resources.msg030, MsgBoxStyle.Exclamation, My.Resources.mbox008)
+            Exit Sub
+        End If
+        PollHold(True)
+        rptWriteMsg.Clear()
+        Try
+            If Sendcomm.OptionChk() AndAlso (OckStat And &H10) <> 0 Then
+                OckStat = OckStat And Not &H10
+                MonStat = MonStat And Not &H400
+                MsgBox(My.Resources.msg040, MsgBoxStyle.Exclamation, My.Resources.mbox008)
+            End If
+            MonStat = MonStat Or &H20
+            ReadDisp.Show()
+            Sendcomm.全項設定(0)
+        Finally
+            ReadDisp.Close()
+            PollHold(False)
+        End Try
+        ScreenRefresh()
+        ErrReport()
+    End Sub
+
 End Class
