@@ -368,9 +368,196 @@ Partial Public Class MainDisp
         End If
         If (UctPStat And 128) = 0 Then
             Timer_Chart.Stop()
+            If (UctPStat And 1) <> 0 Then PagePaint()
         End If
     End Sub
 
+
+#Region "トレース"
+    ''' <summary>The traces' items: CH1 PV, SV, MV and CH2 PV, SV, MV.</summary>
+    Private ReadOnly TraceKmk() As Short = {140, 142, 141, 147, 149, 148}
+    ''' <summary>Samples taken since the trace started; the next one's number.</summary>
+    Private TraceCt As Integer
+
+    ''' <summary>The folder that keeps the trace's samples, a file per half page.</summary>
+    Private ReadOnly Property GraphDir() As String
+        Get
+            Return My.Application.Info.DirectoryPath & "\Graph"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Starts or stops the trace. Starting shows the chart, clears the kept samples and, with
+    ''' chkAllStart ticked, starts logging too; stopping stops logging with chkAllStop ticked.
+    ''' </summary>
+    Private Sub CmdTrace_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdTrace.Click, Menu_Trace.Click
+        If (MonStat And &H2000) = 0 Then
+            TabControl1.SelectedTab = TabPage3
+            My.Computer.FileSystem.CreateDirectory(GraphDir)
+            For Each sFile As String In My.Computer.FileSystem.GetFiles(GraphDir)
+                My.Computer.FileSystem.DeleteFile(sFile)
+            Next
+            TraceCt = 0
+            uct.Start = True
+            MonStat = MonStat Or &H2000
+            CmdTrace.Text = My.Resources.msg386
+            Menu_Trace.Text = My.Resources.msg386
+            StatusGraph.Text = My.Resources.msg108
+            If chkAllStart.Checked AndAlso (MonStat And &H4000) = 0 Then CmdLogging.PerformClick()
+        Else
+            uct.Start = False
+            MonStat = MonStat And Not &H2000
+            CmdTrace.Text = My.Resources.msg385
+            Menu_Trace.Text = My.Resources.msg385
+            StatusGraph.Text = My.Resources.msg107
+            If chkAllStop.Checked AndAlso (MonStat And &H4000) <> 0 Then CmdLogging.PerformClick()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' One sample of the six traces from DataRD (a failed read is a gap) to the chart; called by
+    ''' Timer_Tick once a second while the trace runs online, on a pool thread.
+    ''' </summary>
+    Friend Sub TraceSample()
+        Dim sVal(5) As String
+        For k As Integer = 0 To 5
+            sVal(k) = IIf(DataKB(TraceKmk(k)), "", MakeText(TraceKmk(k), DataRD(TraceKmk(k)), False))
+        Next
+        uct.nValue(CStr(TraceCt)) = String.Join(",", sVal)
+        TraceCt += 1
+        BeginInvoke(New MethodInvoker(Sub()
+                                          For k As Integer = 0 To 5
+                                              lblPaintVArr(k).Text = sVal(k)
+                                          Next
+                                      End Sub))
+    End Sub
+
+    ''' <summary>Keeps each sample the chart took ("number,six values") in its half page's file.</summary>
+    Private Sub uct_PaintPnt(ByVal Data As String, ByVal uctNo As Integer) Handles uct.PaintPnt
+        Dim nCt As Integer = CInt(Split(Data, ",")(0))
+        System.IO.File.AppendAllText(GraphDir & "\" & Format(nCt \ (1800 * uct.Graph.mHani.長時), "0000") & ".dat", Data & vbCrLf)
+    End Sub
+
+    ''' <summary>
+    ''' Draws the page the chart shows from its kept samples, once the chart is loaded: page N is
+    ''' half pages N and N + 1, sample n at X n - N * half page. Samples not taken are gaps.
+    ''' </summary>
+    Friend Sub PagePaint()
+        UctPStat = UctPStat And Not 1
+        If (uct.GrpStat And 1) = 0 Then Exit Sub
+        Dim nHalf As Integer = 1800 * uct.Graph.mHani.長時
+        Dim nPage As Integer = uct.ShowPg
+        Dim sLines As New List(Of String())
+        For nBlock As Integer = nPage To nPage + 1
+            Dim sFile As String = GraphDir & "\" & Format(nBlock, "0000") & ".dat"
+            If Not System.IO.File.Exists(sFile) Then Continue For
+            For Each sLine As String In System.IO.File.ReadAllLines(sFile)
+                sLines.Add(Split(sLine, ","))
+            Next
+        Next
+        Dim nAmount As Integer = 0
+        For Each sLine As String() In sLines
+            nAmount = Math.Max(nAmount, CInt(sLine(0)) - nPage * nHalf + 1)
+        Next
+        Dim ZenBff(6 * nAmount - 1) As String
+        For Each sLine As String() In sLines
+            For k As Integer = 0 To 5
+                ZenBff(k * nAmount + CInt(sLine(0)) - nPage * nHalf) = sLine(k + 1)
+            Next
+        Next
+        uct.PaintImage(ZenBff)
+    End Sub
+
+    ''' <summary>Sets ptSelect's bit for trace k and the traces the chart draws.</summary>
+    Private Sub chkPaint_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkPaint0.CheckedChanged, chkPaint1.CheckedChanged, _
+            chkPaint2.CheckedChanged, chkPaint3.CheckedChanged, chkPaint4.CheckedChanged, chkPaint5.CheckedChanged
+        Dim nBit As Integer = CInt(2 ^ chkPaintArr.IndexOf(sender))
+        If nBit < 1 OrElse uct Is Nothing Then Exit Sub
+        ptSelect = CStr(IIf(sender.Checked, CInt(ptSelect) Or nBit, CInt(ptSelect) And Not nBit))
+        uct.PMBt = CShort(ptSelect)
+    End Sub
+
+    ''' <summary>Picks trace k's colour, kept in ChartColor as a Win32 colour number.</summary>
+    Private Sub btnPaint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPaint0.Click, btnPaint1.Click, _
+            btnPaint2.Click, btnPaint3.Click, btnPaint4.Click, btnPaint5.Click
+        Dim k As Integer = btnPaintArr.IndexOf(sender)
+        Dim dlg As New ColorDialog With {.Color = sender.BackColor}
+        If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        ChartColor(k) = CStr(ColorTranslator.ToWin32(dlg.Color))
+        sender.BackColor = dlg.Color
+        uct.pColor(k) = dlg.Color
+    End Sub
+
+    ''' <summary>
+    ''' The scale group: scale high and low, divisions (1 to 20) and hours per page (1 to 24) are
+    ''' asked for; a value the chart cannot take is refused with a message. Each sets its chart
+    ''' setting and label, and the chart through Timer_Chart's axis recalculation.
+    ''' </summary>
+    Private Sub CmdScale_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdSh.Click, CmdSl.Click, CmdDiv.Click, cmdFulltime.Click
+        Dim sMsg As String = Choose(Array.IndexOf(New Object() {CmdSh, CmdSl, CmdDiv, cmdFulltime}, sender) + 1, _
+                                    My.Resources.msg115, My.Resources.msg116, My.Resources.msg117, My.Resources.msg118)
+        Dim sOld As String = Choose(Array.IndexOf(New Object() {CmdSh, CmdSl, CmdDiv, cmdFulltime}, sender) + 1, ChartSH, ChartSL, ChartToubun, ChartFulltime)
+        Dim sValue As String = Trim(InputBox(sMsg, sender.Text, sOld))
+        If sValue = "" Then Exit Sub
+        If Not IsNumeric(sValue) Then
+            MsgBox(sMsg, MsgBoxStyle.Exclamation, sender.Text)
+            Exit Sub
+        End If
+        Dim dValue As Double = CDbl(sValue)
+        If sender Is CmdSh OrElse sender Is CmdSl Then
+            If (sender Is CmdSh AndAlso dValue <= CDbl(ChartSL)) OrElse (sender Is CmdSl AndAlso dValue >= CDbl(ChartSH)) Then
+                MsgBox(My.Resources.msg119, MsgBoxStyle.Exclamation, sender.Text)
+                Exit Sub
+            End If
+        ElseIf dValue <> Int(dValue) OrElse dValue < 1 OrElse dValue > IIf(sender Is CmdDiv, 20, 24) Then
+            MsgBox(sMsg, MsgBoxStyle.Exclamation, sender.Text)
+            Exit Sub
+        End If
+        If sender Is CmdSh Then
+            ChartSH = sValue : lblGrpShV.Text = sValue : uct.UpScale(False) = CSng(dValue)
+        ElseIf sender Is CmdSl Then
+            ChartSL = sValue : lblGrpSlV.Text = sValue : uct.DnScale(False) = CSng(dValue)
+        ElseIf sender Is CmdDiv Then
+            ChartToubun = sValue : lblGrpDivV.Text = sValue : uct.Toubun(False) = CInt(dValue)
+        Else
+            ChartFulltime = sValue : lblGrpCyouziV.Text = sValue : uct.FullTime(False) = CInt(dValue)
+        End If
+        UctPStat = UctPStat Or &H480
+        Timer_Chart.Start()
+    End Sub
+
+    ''' <summary>The decimals of the chart's scale.</summary>
+    Private Sub cmbSyosuten_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbSyosuten.SelectedIndexChanged
+        If uct Is Nothing OrElse cmbSyosuten.SelectedIndex < 0 Then Exit Sub
+        ChartSyousuten = CStr(cmbSyosuten.SelectedIndex)
+        uct.Sst(False) = cmbSyosuten.SelectedIndex
+        UctPStat = UctPStat Or &H480
+        Timer_Chart.Start()
+    End Sub
+
+    ''' <summary>The unit of the chart's scale, set in SetTani.</summary>
+    Private Sub cmdGrpTani_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdGrpTani.Click
+        Dim dlg As New SetTani
+        dlg.TextBox1.Text = ChartTTani
+        dlg.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>PV2 shown or hidden with its box, as SV_GroupSet reads it.</summary>
+    Private Sub CkbDiffCH_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CkbDiffCH1.CheckedChanged, CkbDiffCH2.CheckedChanged
+        SV_GroupSet()
+    End Sub
+
+    ''' <summary>
+    ''' The answer to ChartStateChk's question (MsgStat &amp;H420, &amp;H40 for Yes): Yes stops the
+    ''' trace and logging and goes to standby; No leaves all running.
+    ''' </summary>
+    Private Sub TraceStopChk(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+        If (MsgStat And &H460) <> &H460 Then Exit Sub
+        If (MonStat And &H2000) <> 0 Then CmdTrace.PerformClick()
+        If (MonStat And &H4000) <> 0 Then CmdLogging.PerformClick()
+        If (MonStat And &H8) <> 0 Then Cmd_ONLINE.PerformClick()
+    End Sub
+#End Region
 
     ''' <summary>
     ''' 設定項目のボタン文字変更

@@ -288,6 +288,7 @@ Partial Public Class MainDisp
                 '確認画面を表示
                 Dim mgBox As New MBox()
                 mgBox.lblKmk.Text = CStr(3)
+                AddHandler mgBox.FormClosed, AddressOf TraceStopChk
                 mgBox.Message(msg037, MessageBoxButtons.YesNo, MessageBoxIcon.Question, mbox008)
 
                 Return True

@@ -582,8 +582,9 @@ Public Class uctChk
 
     ''' <summary>
     ''' Each accepted write counts one sample: it advances TimerCt and opens a new page when the
-    ''' current one is full. It only acts while both B0 (set at the end of Load) and B3 (set by
-    ''' Start) are on.
+    ''' current one is full, puts the six comma-separated values of Value into the DataBf buffers,
+    ''' draws them with PaintPoint and raises PaintPnt with HData and the values. It only acts while
+    ''' both B0 (set at the end of Load) and B3 (set by Start) are on.
     ''' </summary>
     Public WriteOnly Property nValue(ByVal HData As String) As String
         Set(ByVal Value As String)
@@ -641,6 +642,16 @@ Public Class uctChk
             ' This also runs after a new page is opened, so that page's first sample is counted at
             ' half a page plus one.
             TimerCt = TimerCt + 1
+
+            ' Slot 1 moves to slot 0 and takes the new value; a missing value is a gap.
+            Dim sData() As String = Split(Value, ",")
+            Dim Bfs()() As String = {DataBf0, DataBf1, DataBf2, DataBf3, DataBf4, DataBf5}
+            For I As Integer = 0 To 5
+                Bfs(I)(0) = Bfs(I)(1)
+                Bfs(I)(1) = IIf(I <= sData.GetUpperBound(0), sData(I), "")
+            Next
+            PaintPoint()
+            RaiseEvent PaintPnt(HData & "," & Value, Me.TabIndex)
 
         End Set
     End Property
@@ -1042,7 +1053,7 @@ Nexts:          Next
 
         For Each files As String In My.Computer.FileSystem.GetFiles _
             (DirPath, FileIO.SearchOption.SearchAllSubDirectories, "*.*")
-            My.Computer.FileSystem.DeleteFile(files, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteFile(files)
         Next files
 
     End Sub

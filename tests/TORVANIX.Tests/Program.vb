@@ -33,8 +33,12 @@ Friend Module Program
         Return False
     End Function
 
-    ''' <summary>The messages MsgBox shows are answered with their default button.</summary>
+    ''' <summary>
+    ''' The messages MsgBox shows are kept and answered with their default button; InputBox is
+    ''' answered with the next of Answers.
+    ''' </summary>
     Friend Messages As New List(Of String)
+    Friend Answers As New Queue(Of String)
     Private WithEvents BoxWatch As New Timer With {.Interval = 200, .Enabled = True}
 
     Private Sub CloseMessageBoxes() Handles BoxWatch.Tick
@@ -43,6 +47,15 @@ Friend Module Program
                 Dim text As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                 f.Close()
+            ElseIf f.GetType() Is GetType(Form) AndAlso Answers.Count > 0 Then
+                Dim all As New List(Of Control)
+                Dim level As IEnumerable(Of Control) = f.Controls.Cast(Of Control)()
+                While level.Any()
+                    all.AddRange(level)
+                    level = level.SelectMany(Function(c) c.Controls.Cast(Of Control)()).ToList()
+                End While
+                all.OfType(Of TextBox)().First().Text = Answers.Dequeue()
+                all.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.OK OrElse b.Text = "OK").PerformClick()
             End If
         Next
     End Sub
