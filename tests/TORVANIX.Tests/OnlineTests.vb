@@ -5,7 +5,7 @@ Public Class OnlineTests
         Dim disp As MainDisp = StartMain(Nothing)
         Try
             disp.Cmd_ONLINE.PerformClick()
-            Assert.True(WaitFor(Function() CommState = CState.DOMONITOR AndAlso disp.LblCH1_SV_value.Text.Trim() <> ""))
+            Assert.True(WaitFor(Function() CommState = CState.DOMONITOR AndAlso disp.LblCH1_SV_value.Text.Trim() <> ""), State())
             Assert.Equal(500S, DataRD(1))
             Assert.Equal(30S, DataRD(12))
             Assert.Equal(&H129, MOPUSE_1)

@@ -9,6 +9,8 @@ Friend Module Program
     End Property
 
     Friend Function StartMain() As MainDisp
+        ' The status words start as in a new process.
+        MonStat = 0 : ComStat = 0 : OckStat = 0 : MsgStat = 0 : UctPStat = 0 : CommState = CState.DOIDLE
         Hedar.Main()
         Return TORVANIX.My.MyProject.Forms.MainDisp
     End Function
@@ -65,7 +67,7 @@ Friend Module Program
         PlaceUnit(unit)
         Dim disp As MainDisp = StartMain(Nothing)
         disp.Cmd_ONLINE.PerformClick()
-        Assert.True(WaitFor(Function() CommState = CState.DOMONITOR))
+        Assert.True(WaitFor(Function() CommState = CState.DOMONITOR), State())
         Return disp
     End Function
 
@@ -80,9 +82,14 @@ Friend Module Program
         Return CShort(Val("&H" & WCLCom.GetNData(reply)))
     End Function
 
+    ''' <summary>The status words and the messages shown, for a failed wait.</summary>
+    Friend Function State() As String
+        Return String.Format("MonStat {0:X} ComStat {1:X} OckStat {2:X} CommState {3} Port {4} Messages {5}", MonStat, ComStat, OckStat, CommState, OCK.Com.Port, String.Join(" | ", Messages))
+    End Function
+
     ''' <summary>Back to standby when online, then the window closed without the exit question.</summary>
     Friend Sub StopMain(ByVal disp As MainDisp)
-        If (MonStat And &H8) <> 0 Then disp.Cmd_ONLINE.PerformClick()
+        If (MonStat And &H8) <> 0 Then disp.Cmd_ONLINE_Click(disp.Cmd_ONLINE, EventArgs.Empty)
         disp.mTimer.Change(Threading.Timeout.Infinite, Threading.Timeout.Infinite)
         disp.Dispose()
     End Sub

@@ -19,7 +19,7 @@ Public Class SettingTests
             Assert.True(WaitFor(Function() DataRD(2) = 1S))
             Assert.Equal("STOP", disp.Lbls(2).Text)
             PollHold(True)
-            Assert.Equal(125S, UnitValue(8))
+            Assert.True(125S = UnitValue(8), State())
             Assert.Equal(1S, UnitValue(2))
         Finally
             StopMain(disp)
