@@ -559,6 +559,85 @@ Partial Public Class MainDisp
     End Sub
 #End Region
 
+#Region "ロギング"
+    ''' <summary>The log file being written, and the traces it takes (ChartLogSel's bits at its start).</summary>
+    Private LogFile As String
+    Private LogSel As Integer
+
+    ''' <summary>Starts logging, asking for the log file, or stops it.</summary>
+    Private Sub CmdLogging_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdLogging.Click, Menu_Logging.Click
+        If (MonStat And &H4000) <> 0 Then
+            Timer_Log.Stop()
+            MonStat = MonStat And Not &H4000
+            CmdLogging.Text = My.Resources.msg387
+            Menu_Logging.Text = My.Resources.msg387
+            StatusLogging.Text = My.Resources.msg088
+            Exit Sub
+        End If
+        Dim dlg As New SaveFileDialog With {.Filter = My.Resources.msg142, .DefaultExt = "txt", .Title = My.Resources.msg390}
+        If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        LogStart(dlg.FileName)
+    End Sub
+
+    ''' <summary>
+    ''' Starts logging into sFile, whose first line names the columns: the date and time, then the
+    ''' ticked traces. Timer_Log then adds a line every ChartLogTime seconds.
+    ''' </summary>
+    Friend Sub LogStart(ByVal sFile As String)
+        LogFile = sFile
+        LogSel = CInt(ChartLogSel)
+        Dim sHead As String = My.Resources.msg148
+        For k As Integer = 0 To 5
+            If (LogSel And CInt(2 ^ k)) <> 0 Then sHead &= "," & chkLogArr(k).Text
+        Next
+        System.IO.File.WriteAllText(sFile, sHead & vbCrLf, System.Text.Encoding.GetEncoding("Shift-JIS"))
+        lblLSAdr.Text = sFile
+        Timer_Log.Interval = GRP.LogTime * 1000
+        Timer_Log.Start()
+        MonStat = MonStat Or &H4000
+        CmdLogging.Text = My.Resources.msg388
+        Menu_Logging.Text = My.Resources.msg388
+        StatusLogging.Text = My.Resources.msg109
+    End Sub
+
+    ''' <summary>A line of the log while online: the date and time, then the values (a failed read is empty).</summary>
+    Private Sub Timer_Log_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_Log.Tick
+        If (MonStat And &H8) = 0 Then Exit Sub
+        Dim sLine As String = Now.ToString("yyyy/MM/dd HH:mm:ss")
+        For k As Integer = 0 To 5
+            If (LogSel And CInt(2 ^ k)) <> 0 Then sLine &= "," & IIf(DataKB(TraceKmk(k)), "", MakeText(TraceKmk(k), DataRD(TraceKmk(k)), False))
+        Next
+        System.IO.File.AppendAllText(LogFile, sLine & vbCrLf, System.Text.Encoding.GetEncoding("Shift-JIS"))
+    End Sub
+
+    ''' <summary>The logging interval: a whole number of seconds from 1 to 3600.</summary>
+    Private Sub Cmd_Time_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_Time.Click
+        Dim sValue As String = Trim(InputBox(My.Resources.msg102, Cmd_Time.Text, ChartLogTime))
+        If sValue = "" Then Exit Sub
+        If Not IsNumeric(sValue) OrElse Val(sValue) <> Int(Val(sValue)) OrElse Val(sValue) < 1 OrElse Val(sValue) > 3600 Then
+            MsgBox(My.Resources.msg102, MsgBoxStyle.Exclamation, Cmd_Time.Text)
+            Exit Sub
+        End If
+        ChartLogTime = CStr(CInt(sValue))
+        GRP.LogTime = CInt(sValue)
+        lblTimer.Text = ChartLogTime
+        Timer_Log.Interval = GRP.LogTime * 1000
+    End Sub
+
+    ''' <summary>Log box k sets ChartLogSel's bit k.</summary>
+    Private Sub chkLog_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox7.CheckedChanged, CheckBox6.CheckedChanged, _
+            CheckBox5.CheckedChanged, CheckBox4.CheckedChanged, CheckBox1.CheckedChanged, CheckBox2.CheckedChanged
+        Dim nBit As Integer = CInt(2 ^ chkLogArr.IndexOf(sender))
+        If nBit < 1 Then Exit Sub
+        ChartLogSel = CStr(IIf(sender.Checked, CInt(ChartLogSel) Or nBit, CInt(ChartLogSel) And Not nBit))
+    End Sub
+
+    ''' <summary>Logging starts and stops with the trace while these are ticked.</summary>
+    Private Sub chkAll_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkAllStart.CheckedChanged, chkAllStop.CheckedChanged
+        ChartSyn(IIf(sender Is chkAllStart, 0, 1)) = IIf(sender.Checked, "1", "0")
+    End Sub
+#End Region
+
     ''' <summary>
     ''' 設定項目のボタン文字変更
     ''' </summary>

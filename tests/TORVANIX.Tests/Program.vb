@@ -49,6 +49,10 @@ Friend Module Program
                 Dim text As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                 f.Close()
+            ElseIf f.GetType().Name = "DialogForm" Then
+                ' A file dialog is cancelled; hiding it is what ends it under Mono.
+                Messages.Add("file dialog")
+                f.Hide()
             ElseIf f.GetType() Is GetType(Form) AndAlso Answers.Count > 0 Then
                 Dim all As New List(Of Control)
                 Dim level As IEnumerable(Of Control) = f.Controls.Cast(Of Control)()
