@@ -317,4 +317,55 @@ Partial Public Class MainDisp
     Private _pageNumber As Integer
     Private _copyNumber As Integer
 
+    ''' <summary>
+    ''' Shows the print preview of the window as it is now, one page, from which it can be printed.
+    ''' </summary>
+    Private Sub Menu_Print_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_Print.Click
+        Using dlg As New PrintPreviewDialog()
+            dlg.Document = PrintDoc()
+            dlg.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>Captures the window as it shows on screen into prtGamen and gives the document that prints it.</summary>
+    Friend Function PrintDoc() As PrintDocument
+        prtGamen = New Bitmap(Me.Width, Me.Height)
+        Using g As Graphics = Graphics.FromImage(prtGamen)
+            g.CopyFromScreen(Me.Location, Point.Empty, Me.Size)
+        End Using
+        Dim doc As New PrintDocument()
+        doc.DocumentName = Me.Text
+        AddHandler doc.BeginPrint, AddressOf prtDoc_BeginPrint
+        AddHandler doc.PrintPage, AddressOf prtDoc_PrintPage
+        Return doc
+    End Function
+
+    ''' <summary>Each print job counts its pages and copies from the start.</summary>
+    Private Sub prtDoc_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
+        _pageNumber = 0
+        _copyNumber = 0
+    End Sub
+
+    ''' <summary>
+    ''' Draws the captured window scaled to fit the page's margins; after MAX_PAGE_COUNT pages a
+    ''' copy is done, and the job ends with the copies the printer settings ask for.
+    ''' </summary>
+    Private Sub prtDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        Dim scale As Single = Math.Min(CSng(e.MarginBounds.Width / prtGamen.Width), CSng(e.MarginBounds.Height / prtGamen.Height))
+        e.Graphics.DrawImage(prtGamen, e.MarginBounds.Left, e.MarginBounds.Top, prtGamen.Width * scale, prtGamen.Height * scale)
+        _pageNumber += 1
+        If _pageNumber < MAX_PAGE_COUNT Then
+            e.HasMorePages = True
+            Exit Sub
+        End If
+        _pageNumber = 0
+        _copyNumber += 1
+        e.HasMorePages = _copyNumber < e.PageSettings.PrinterSettings.Copies
+    End Sub
+
+    ''' <summary>The program's name and version.</summary>
+    Private Sub Menu_Version_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_Version.Click
+        MsgBox(My.Application.Info.Title & vbCrLf & My.Resources.msg403 & " " & My.Application.Info.Version.ToString(), MsgBoxStyle.Information, My.Resources.msg403)
+    End Sub
+
 End Class

@@ -1,0 +1,28 @@
+Imports System.Drawing.Printing
+
+Public Class PrintTests
+    <Fact>
+    Public Sub ThePrintPreviewHoldsTheCapturedScreenOnOnePage()
+        Dim disp As MainDisp = StartMain(Nothing)
+        Try
+            disp.Location = Point.Empty
+            Application.DoEvents()
+            Dim doc As PrintDocument = disp.PrintDoc()
+            Dim preview As New PreviewPrintController()
+            doc.PrintController = preview
+            doc.Print()
+            Dim pages() As PreviewPageInfo = preview.GetPreviewPageInfo()
+            Assert.Single(pages)
+            Dim page As New Bitmap(pages(0).Image)
+            Dim cyan As Integer = 0
+            For x As Integer = 0 To page.Width - 1 Step 2
+                For y As Integer = 0 To page.Height - 1 Step 2
+                    If page.GetPixel(x, y).ToArgb() = Color.LightCyan.ToArgb() Then cyan += 1
+                Next
+            Next
+            Assert.True(cyan > 100, "parameter buttons on the page: " & cyan)
+        Finally
+            StopMain(disp)
+        End Try
+    End Sub
+End Class
