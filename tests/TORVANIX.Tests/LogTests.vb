@@ -5,6 +5,7 @@ Public Class LogTests
         Dim file As String = Path.Combine(Path.GetTempPath(), "torvanix-log.txt")
         Try
             disp.TabControl1.SelectedTab = disp.TabPage3
+            disp.chkLogArr.ForEach(Sub(box) box.Checked = True)
             disp.chkLogArr(2).Checked = False
             disp.chkLogArr(5).Checked = False
             Assert.Equal("27", ChartLogSel)
