@@ -39,7 +39,6 @@ Public Class FileTests
         Dim disp As MainDisp = StartMain(Nothing)
         Dim chart As String = Path.Combine(AppDir, "WCLTrace.dat")
         Try
-            If IO.File.Exists(chart) Then IO.File.SetAttributes(chart, FileAttributes.Normal) : IO.File.Delete(chart)
             disp.Close()
             Dim question As MBox = Dialog(Of MBox)()
             question.cmdCancel.PerformClick()

@@ -15,8 +15,13 @@ Friend Module Program
         Return TORVANIX.My.MyProject.Forms.MainDisp
     End Function
 
-    ''' <summary>Starts the program with the line settings of ComSet.dat given (Main's defaults when Nothing).</summary>
+    ''' <summary>
+    ''' Starts the program with the line settings of ComSet.dat given (Main's defaults when Nothing)
+    ''' and Main's default chart settings.
+    ''' </summary>
     Friend Function StartMain(ByVal comSet() As String) As MainDisp
+        Dim chart As String = Path.Combine(AppDir, "WCLTrace.dat")
+        If IO.File.Exists(chart) Then IO.File.SetAttributes(chart, FileAttributes.Normal) : IO.File.Delete(chart)
         Dim file As String = Path.Combine(AppDir, "ComSet.dat")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         If comSet IsNot Nothing Then IO.File.WriteAllLines(file, comSet)

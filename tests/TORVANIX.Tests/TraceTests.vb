@@ -36,8 +36,6 @@ Public Class TraceTests
 
     <Fact>
     Public Sub TheScaleIsCheckedAndItsSettingsComeBackAtTheNextStart()
-        Dim chart As String = Path.Combine(AppDir, "WCLTrace.dat")
-        If IO.File.Exists(chart) Then IO.File.SetAttributes(chart, FileAttributes.Normal) : IO.File.Delete(chart)
         Dim disp As MainDisp = StartMain(Nothing)
         Try
             disp.TabControl1.SelectedTab = disp.TabPage3
@@ -62,7 +60,7 @@ Public Class TraceTests
         Finally
             StopMain(disp)
         End Try
-        disp = StartMain(Nothing)
+        disp = StartMain()
         Try
             Assert.Equal(New String() {"8", "2", "300", "2", "47"}, New String() {ChartToubun, ChartFulltime, ChartSH, ChartSyousuten, ptSelect})
             Assert.Equal(8, disp.uct.Toubun)
