@@ -494,9 +494,9 @@ Partial Public Class MainDisp
     ''' setting and label, and the chart through Timer_Chart's axis recalculation.
     ''' </summary>
     Private Sub CmdScale_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdSh.Click, CmdSl.Click, CmdDiv.Click, cmdFulltime.Click
-        Dim sMsg As String = Choose(Array.IndexOf(New Object() {CmdSh, CmdSl, CmdDiv, cmdFulltime}, sender) + 1, _
-                                    My.Resources.msg115, My.Resources.msg116, My.Resources.msg117, My.Resources.msg118)
-        Dim sOld As String = Choose(Array.IndexOf(New Object() {CmdSh, CmdSl, CmdDiv, cmdFulltime}, sender) + 1, ChartSH, ChartSL, ChartToubun, ChartFulltime)
+        Dim nCmd As Integer = Array.IndexOf(New Object() {CmdSh, CmdSl, CmdDiv, cmdFulltime}, sender) + 1
+        Dim sMsg As String = Choose(nCmd, My.Resources.msg115, My.Resources.msg116, My.Resources.msg117, My.Resources.msg118)
+        Dim sOld As String = Choose(nCmd, ChartSH, ChartSL, ChartToubun, ChartFulltime)
         Dim sValue As String = Trim(InputBox(sMsg, sender.Text, sOld))
         If sValue = "" Then Exit Sub
         If Not IsNumeric(sValue) Then

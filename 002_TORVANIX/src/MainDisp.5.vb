@@ -343,14 +343,7 @@ Partial Public Class MainDisp
             ' Stops the polling timer so that nothing uses the closed port.
             mTimer.Change(Timeout.Infinite, Timeout.Infinite)
 
-            Cmd_ONLINE.Text = msg020
-            Lbl_ONLINE.Text = msg021
-            Lbl_ONLINE.BackColor = Color.White
-            Lbl_STANDBY.Text = msg023
-            Lbl_STANDBY.BackColor = Color.White
-            Menu_Comm.Enabled = True
-            Menu_Change.Enabled = True
-            StatusZyoutai.Text = msg004
+            StandbyShow()
         Else
             System.Windows.Forms.Application.UseWaitCursor = True
 
@@ -364,6 +357,18 @@ Partial Public Class MainDisp
             ' Starts polling at once and repeats every 100 ms.
             mTimer.Change(0, 100)
         End If
+    End Sub
+
+    ''' <summary>The monitor's buttons and lamps, the menus and the status bar in standby.</summary>
+    Friend Sub StandbyShow()
+        Cmd_ONLINE.Text = msg020
+        Lbl_ONLINE.Text = msg021
+        Lbl_ONLINE.BackColor = Color.White
+        Lbl_STANDBY.Text = msg023
+        Lbl_STANDBY.BackColor = Color.White
+        Menu_Comm.Enabled = True
+        Menu_Change.Enabled = True
+        StatusZyoutai.Text = msg004
     End Sub
 
     Friend Sub CBtnEnable(Optional ByVal Enb As Boolean = True)
