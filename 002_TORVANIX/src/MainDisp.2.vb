@@ -403,14 +403,14 @@ Partial Public Class MainDisp
             CmdTrace.Text = My.Resources.msg386
             Menu_Trace.Text = My.Resources.msg386
             StatusGraph.Text = My.Resources.msg108
-            If chkAllStart.Checked AndAlso (MonStat And &H4000) = 0 Then CmdLogging.PerformClick()
+            If chkAllStart.Checked AndAlso (MonStat And &H4000) = 0 Then CmdLogging_Click(CmdLogging, EventArgs.Empty)
         Else
             uct.Start = False
             MonStat = MonStat And Not &H2000
             CmdTrace.Text = My.Resources.msg385
             Menu_Trace.Text = My.Resources.msg385
             StatusGraph.Text = My.Resources.msg107
-            If chkAllStop.Checked AndAlso (MonStat And &H4000) <> 0 Then CmdLogging.PerformClick()
+            If chkAllStop.Checked AndAlso (MonStat And &H4000) <> 0 Then CmdLogging_Click(CmdLogging, EventArgs.Empty)
         End If
     End Sub
 
@@ -553,9 +553,9 @@ Partial Public Class MainDisp
     ''' </summary>
     Private Sub TraceStopChk(ByVal sender As Object, ByVal e As FormClosedEventArgs)
         If (MsgStat And &H460) <> &H460 Then Exit Sub
-        If (MonStat And &H2000) <> 0 Then CmdTrace.PerformClick()
-        If (MonStat And &H4000) <> 0 Then CmdLogging.PerformClick()
-        If (MonStat And &H8) <> 0 Then Cmd_ONLINE.PerformClick()
+        If (MonStat And &H2000) <> 0 Then CmdTrace_Click(CmdTrace, EventArgs.Empty)
+        If (MonStat And &H4000) <> 0 Then CmdLogging_Click(CmdLogging, EventArgs.Empty)
+        If (MonStat And &H8) <> 0 Then Cmd_ONLINE_Click(Cmd_ONLINE, EventArgs.Empty)
     End Sub
 #End Region
 
@@ -600,9 +600,9 @@ Partial Public Class MainDisp
         StatusLogging.Text = My.Resources.msg109
     End Sub
 
-    ''' <summary>A line of the log while online: the date and time, then the values (a failed read is empty).</summary>
+    ''' <summary>A line of the log once the unit is monitored: the date and time, then the values (a failed read is empty).</summary>
     Private Sub Timer_Log_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_Log.Tick
-        If (MonStat And &H8) = 0 Then Exit Sub
+        If (MonStat And &H8) = 0 OrElse CommState <> CState.DOMONITOR Then Exit Sub
         Dim sLine As String = Now.ToString("yyyy/MM/dd HH:mm:ss")
         For k As Integer = 0 To 5
             If (LogSel And CInt(2 ^ k)) <> 0 Then sLine &= "," & IIf(DataKB(TraceKmk(k)), "", MakeText(TraceKmk(k), DataRD(TraceKmk(k)), False))

@@ -32,6 +32,25 @@ Public Class LogTests
     End Sub
 
     <Fact>
+    Public Sub YesToTheStandbyQuestionOnTheMonitorTabStopsTraceAndLoggingAndGoesToStandby()
+        Dim disp As MainDisp = StartOnline()
+        Try
+            disp.TabControl1.SelectedTab = disp.TabPage3
+            disp.chkAllStop.Checked = False
+            disp.CmdTrace.PerformClick()
+            disp.LogStart(Path.Combine(Path.GetTempPath(), "torvanix-log.txt"))
+            disp.TabControl1.SelectedTab = disp.TabPage1
+            disp.Cmd_ONLINE.PerformClick()
+            Dialog(Of MBox)().cmdOK.PerformClick()
+            Assert.True(WaitFor(Function() (MonStat And &H8) = 0 AndAlso Application.OpenForms.OfType(Of MBox)().Count() = 0), State())
+            Assert.Equal(0, MonStat And &H6000)
+            Assert.Equal(TORVANIX.My.Resources.Resources.msg020, disp.Cmd_ONLINE.Text)
+        Finally
+            StopMain(disp)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ALogSpeedThatIsNotAWholeNumberOfSecondsIsRefused()
         Dim disp As MainDisp = StartMain(Nothing)
         Try
