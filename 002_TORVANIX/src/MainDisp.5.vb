@@ -369,6 +369,7 @@ Partial Public Class MainDisp
         Menu_Comm.Enabled = True
         Menu_Change.Enabled = True
         StatusZyoutai.Text = msg004
+        StatusError.Text = ""
     End Sub
 
     Friend Sub CBtnEnable(Optional ByVal Enb As Boolean = True)

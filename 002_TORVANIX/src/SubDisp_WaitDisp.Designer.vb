@@ -40,13 +40,15 @@ Partial Class SubDisp_WaitDisp
         '
         Me.lblNames.Location = New System.Drawing.Point(20, 44)
         Me.lblNames.Name = "lblNames"
-        Me.lblNames.Size = New System.Drawing.Size(120, 168)
-        Me.lblNames.Text = "Protocol" & vbCrLf & "Port" & vbCrLf & "Speed" & vbCrLf & "Data bits" & vbCrLf & "Parity" & vbCrLf & "Stop bits" & vbCrLf & "Address"
+        Me.lblNames.Size = New System.Drawing.Size(120, 22)
+        Me.lblNames.Text = "Protocol"
         '
-        'Lbl_Protocol .. Lbl_No, one row each
+        'Lbl_Protocol .. Lbl_No, one row each beside its name
         '
         Dim row As Integer = 0
         For Each lbl As System.Windows.Forms.Label In New System.Windows.Forms.Label() {Me.Lbl_Protocol, Me.Lbl_Port, Me.Lbl_Speed, Me.Lbl_Databit, Me.Lbl_Parity, Me.Lbl_Stopbit, Me.Lbl_No}
+            If row > 0 Then Me.Controls.Add(New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(20, 44 + 24 * row), .Size = Me.lblNames.Size, _
+                .Text = Choose(row, "Port", "Speed", "Data bits", "Parity", "Stop bits", "Address")})
             lbl.Location = New System.Drawing.Point(150, 44 + 24 * row)
             lbl.Size = New System.Drawing.Size(170, 22)
             lbl.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D

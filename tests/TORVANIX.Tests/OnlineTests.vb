@@ -38,18 +38,49 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
-    Public Sub AUnitThatStopsAnsweringTakesTheProgramBackToStandby()
+    Public Sub AUnitThatStopsAnsweringShowsTheReadErrorWhilePollingGoesOnUntilItAnswersAgain()
         PlaceUnit()
         Dim disp As MainDisp = StartMain(New String() {"0", "COM1", "9600", "EVEN", "7", "1", "10", "0", "1"})
         Try
             disp.Cmd_ONLINE.PerformClick()
             Assert.True(WaitFor(Function() CommState = CState.DOMONITOR))
-            Messages.Clear()
             PlaceUnit("address=9")
-            Assert.True(WaitFor(Function() (MonStat And &H8) = 0, 40))
-            Assert.True(WaitFor(Function() disp.Cmd_ONLINE.Text = TORVANIX.My.Resources.Resources.msg020))
-            Assert.True(Messages.Exists(Function(m) m.Contains(TORVANIX.My.Resources.Resources.msg006)))
+            Assert.True(WaitFor(Function() disp.StatusError.Text = TORVANIX.My.Resources.Resources.msg447))
+            WaitFor(Function() False, 3)
+            Assert.Equal(8, MonStat And &H8)
+            Assert.Equal(0, OCK.USBErrCt)
+            PlaceUnit()
+            Assert.True(WaitFor(Function() disp.StatusError.Text = "" AndAlso Not DataKB(142)), State())
+
+            PlaceUnit("address=9")
+            Assert.True(WaitFor(Function() disp.StatusError.Text <> ""))
+            disp.Cmd_ONLINE_Click(disp.Cmd_ONLINE, EventArgs.Empty)
+            Assert.Equal("", disp.StatusError.Text)
         Finally
+            StopMain(disp)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ACancelledSearchKeepsTheLineSettingsAndOnlineThenReadsTheUnit()
+        PlaceUnit("port=COM3", "address=2", "baud=19200")
+        Dim disp As MainDisp = StartMain(New String() {"0", "COM3", "9600", "EVEN", "7", "1", "10", "0", "2"})
+        Dim cancel As New Timer With {.Interval = 50, .Enabled = True}
+        AddHandler cancel.Tick, Sub()
+                                    Dim search As SubDisp_WaitDisp = Application.OpenForms.OfType(Of SubDisp_WaitDisp)().FirstOrDefault()
+                                    If search IsNot Nothing AndAlso search.Lbl_Port.Text = "COM3" AndAlso Val(search.Lbl_No.Text) >= 4 Then search.cmdCancel.PerformClick()
+                                End Sub
+        Try
+            Dim before = OCK.Com
+            disp.Menu_Comm.PerformClick()
+            cancel.Dispose()
+            Assert.Equal(before, OCK.Com)
+            PlaceUnit("port=COM3", "address=2")
+            disp.Cmd_ONLINE.PerformClick()
+            Assert.True(WaitFor(Function() CommState = CState.DOMONITOR AndAlso disp.LblCH1_SV_value.Text.Trim() = "50.0"), State())
+            Assert.Equal(2, AdrNumber())
+        Finally
+            cancel.Dispose()
             StopMain(disp)
         End Try
     End Sub
