@@ -10,7 +10,7 @@ command -v cupsd >/dev/null || need="$need cups printer-driver-cups-pdf"
 if [ -n "$need" ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
 fi
-# Printing (and Mono's print preview) needs a printer: a PDF printer on a local CUPS.
+# Printing needs a printer: a PDF printer on a local CUPS.
 pgrep -x cupsd >/dev/null || cupsd
 for i in 1 2 3 4 5; do lpstat -r >/dev/null 2>&1 && break; sleep 1; done
 lpstat -d 2>/dev/null | grep -q PDF || { lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null && lpadmin -d PDF; }

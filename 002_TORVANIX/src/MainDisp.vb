@@ -318,17 +318,23 @@ Partial Public Class MainDisp
     Private _copyNumber As Integer
 
     ''' <summary>
-    ''' Shows the print preview of the window as it is now, one page, from which it can be printed.
+    ''' Prints the window as it is now, one page a copy, on the printer and with the copies chosen
+    ''' in the print dialog.
     ''' </summary>
     Private Sub Menu_Print_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_Print.Click
-        Using dlg As New PrintPreviewDialog()
-            dlg.Document = PrintDoc()
-            dlg.ShowDialog(Me)
+        Dim doc As PrintDocument = PrintDoc()
+        Using dlg As New PrintDialog With {.Document = doc}
+            If dlg.ShowDialog(Me) = DialogResult.OK Then doc.Print()
         End Using
     End Sub
 
-    ''' <summary>Captures the window as it shows on screen into prtGamen and gives the document that prints it.</summary>
+    ''' <summary>
+    ''' Captures the window as it shows on screen, repainted first so that no closed menu stays on
+    ''' it, into prtGamen and gives the document that prints it.
+    ''' </summary>
     Friend Function PrintDoc() As PrintDocument
+        Me.Refresh()
+        Application.DoEvents()
         prtGamen = New Bitmap(Me.Width, Me.Height)
         Using g As Graphics = Graphics.FromImage(prtGamen)
             g.CopyFromScreen(Me.Location, Point.Empty, Me.Size)
@@ -340,15 +346,24 @@ Partial Public Class MainDisp
         Return doc
     End Function
 
-    ''' <summary>Each print job counts its pages and copies from the start.</summary>
+    ''' <summary>The copies the print dialog asked for, which prtDoc_PrintPage draws.</summary>
+    Private _copyCount As Integer
+
+    ''' <summary>
+    ''' Each print job counts its pages and copies from the start. The copies are drawn page by
+    ''' page, so the printer is sent one copy of the job.
+    ''' </summary>
     Private Sub prtDoc_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs)
         _pageNumber = 0
         _copyNumber = 0
+        Dim settings As PrinterSettings = CType(sender, PrintDocument).PrinterSettings
+        _copyCount = settings.Copies
+        settings.Copies = 1
     End Sub
 
     ''' <summary>
     ''' Draws the captured window scaled to fit the page's margins; after MAX_PAGE_COUNT pages a
-    ''' copy is done, and the job ends with the copies the printer settings ask for.
+    ''' copy is done, and the job ends with the copies the print dialog asked for.
     ''' </summary>
     Private Sub prtDoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Dim scale As Single = Math.Min(CSng(e.MarginBounds.Width / prtGamen.Width), CSng(e.MarginBounds.Height / prtGamen.Height))
@@ -360,7 +375,7 @@ Partial Public Class MainDisp
         End If
         _pageNumber = 0
         _copyNumber += 1
-        e.HasMorePages = _copyNumber < e.PageSettings.PrinterSettings.Copies
+        e.HasMorePages = _copyNumber < _copyCount
     End Sub
 
     ''' <summary>The program's name and version.</summary>

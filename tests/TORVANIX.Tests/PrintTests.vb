@@ -2,17 +2,18 @@ Imports System.Drawing.Printing
 
 Public Class PrintTests
     <Fact>
-    Public Sub ThePrintPreviewHoldsTheCapturedScreenOnOnePage()
+    Public Sub TwoCopiesOfTheCapturedScreenAreTwoPages()
         Dim disp As MainDisp = StartMain(Nothing)
         Try
             disp.Location = Point.Empty
             Application.DoEvents()
             Dim doc As PrintDocument = disp.PrintDoc()
+            doc.PrinterSettings.Copies = 2
             Dim preview As New PreviewPrintController()
             doc.PrintController = preview
             doc.Print()
             Dim pages() As PreviewPageInfo = preview.GetPreviewPageInfo()
-            Assert.Single(pages)
+            Assert.Equal(2, pages.Length)
             Dim page As New Bitmap(pages(0).Image)
             Dim cyan As Integer = 0
             For x As Integer = 0 To page.Width - 1 Step 2
