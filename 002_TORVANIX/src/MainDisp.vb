@@ -319,13 +319,16 @@ Partial Public Class MainDisp
 
     ''' <summary>
     ''' Prints the window as it is now, one page a copy, on the printer and with the copies chosen
-    ''' in the print dialog.
+    ''' in the print dialog. The job is printed without the print dialog's status window, which
+    ''' would stay open, hidden, after it and keep the program running.
     ''' </summary>
     Private Sub Menu_Print_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Menu_Print.Click
         Dim doc As PrintDocument = PrintDoc()
         Using dlg As New PrintDialog With {.Document = doc}
-            If dlg.ShowDialog(Me) = DialogResult.OK Then doc.Print()
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
         End Using
+        doc.PrintController = New StandardPrintController()
+        doc.Print()
     End Sub
 
     ''' <summary>

@@ -2,11 +2,15 @@ Imports System.Drawing.Printing
 
 Public Class PrintTests
     <Fact>
-    Public Sub TwoCopiesOfTheCapturedScreenAreTwoPages()
+    Public Sub APrintLeavesNoWindowAndTwoCopiesOfTheCapturedScreenAreTwoPages()
         Dim disp As MainDisp = StartMain(Nothing)
         Try
             disp.Location = Point.Empty
             Application.DoEvents()
+            Dim forms As Integer = Application.OpenForms.Count
+            disp.Menu_Print.PerformClick()
+            Assert.Contains("print dialog", Messages)
+            Assert.Equal(forms, Application.OpenForms.Count)
             Dim doc As PrintDocument = disp.PrintDoc()
             doc.PrinterSettings.Copies = 2
             Dim preview As New PreviewPrintController()

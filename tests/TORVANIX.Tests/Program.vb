@@ -54,6 +54,10 @@ Friend Module Program
                 Dim text As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                 Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                 f.Close()
+            ElseIf f.GetType().Name = "DialogForm" AndAlso f.Text = "Print" Then
+                ' The print dialog prints with what it shows.
+                Messages.Add("print dialog")
+                f.AcceptButton.PerformClick()
             ElseIf f.GetType().Name = "DialogForm" Then
                 ' A file dialog is cancelled; hiding it is what ends it under Mono.
                 Messages.Add("file dialog")
