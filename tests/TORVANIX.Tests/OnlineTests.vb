@@ -84,4 +84,30 @@ Public Class OnlineTests
             StopMain(disp)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ONLINEDuringASearchStartsNoSecondSearchAndTheUnitFoundIsReadAfterwards()
+        PlaceUnit("address=3")
+        Dim disp As MainDisp = StartMain(Nothing)
+        Dim clicked As Boolean = False
+        Dim online As New Timer With {.Interval = 50, .Enabled = True}
+        AddHandler online.Tick, Sub()
+                                    If clicked OrElse Not Application.OpenForms.OfType(Of SubDisp_WaitDisp)().Any() Then Exit Sub
+                                    clicked = True
+                                    disp.Cmd_ONLINE.PerformClick()
+                                End Sub
+        Try
+            disp.Menu_Comm.PerformClick()
+            online.Dispose()
+            Assert.True(clicked)
+            Assert.Equal(0, MonStat And &H8)
+            Assert.Equal(3, AdrNumber())
+            disp.Cmd_ONLINE.PerformClick()
+            Assert.True(WaitFor(Function() CommState = CState.DOMONITOR AndAlso disp.LblCH1_SV_value.Text.Trim() = "50.0"), State())
+            Assert.Equal("", disp.StatusError.Text)
+        Finally
+            online.Dispose()
+            StopMain(disp)
+        End Try
+    End Sub
 End Class
