@@ -24,6 +24,9 @@ Public Class TraceTests
             disp.CmdTrace.PerformClick()
             Assert.True(WaitFor(Function() RedAtStart(disp)))
             Assert.Equal("50.0", disp.lblPaintVArr(1).Text)
+            ' The page is drawn again as lines between samples, so one sample alone draws nothing.
+            Dim samples As String = Path.Combine(AppDir, "Graph", "0000.dat")
+            Assert.True(WaitFor(Function() IO.File.ReadAllLines(samples).Length >= 2))
             disp.CmdTrace.PerformClick()
             Assert.Equal(0, MonStat And &H2000)
             Application.DoEvents()
