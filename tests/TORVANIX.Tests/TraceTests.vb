@@ -20,6 +20,10 @@ Public Class TraceTests
         Dim disp As MainDisp = StartOnline()
         Try
             ChartColor(0) = "255"
+            ' Only CH1 PV is drawn, so that no trace drawn after it covers its red near CH2 PV.
+            For k As Integer = 1 To 5
+                disp.chkPaintArr(k).Checked = False
+            Next
             disp.TabControl1.SelectedTab = disp.TabPage3
             disp.CmdTrace.PerformClick()
             Assert.True(WaitFor(Function() RedAtStart(disp)))
