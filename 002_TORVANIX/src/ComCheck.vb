@@ -471,7 +471,7 @@ Public Class ComCheck
                 Select Case nCom
                     Case sCom, sCom - 22
                     Case sCom + 110
-                        If nCom <> 23 Then UseKmkChk = False
+                        If sCom <> 23 Then UseKmkChk = False
                     Case AdrNo + 1
                         UseKmkChk = True
                     Case Else
@@ -482,7 +482,7 @@ Public Class ComCheck
                 Select Case nCom
                     Case sCom, sCom - 23
                     Case sCom + 109
-                        If nCom <> 24 Then UseKmkChk = False
+                        If sCom <> 24 Then UseKmkChk = False
                     Case AdrNo + 1
                         UseKmkChk = True
                     Case Else
@@ -700,7 +700,7 @@ Public Class ComCheck
                         If WCLVer * 100 + WCLRev > 203 Then UseKmkChk = True
                     Case 59, 61
                     Case 60
-                        If (MINPBLK1 And &H10) = 0 Then UseKmkChk = False
+                        If (MINPBLK1 And &H10) <> 0 Then UseKmkChk = True
                     Case 68, 74
                     Case 93 To 97
                     Case 120
@@ -848,7 +848,7 @@ Public Class ComCheck
         If cmdNo = 0 OrElse cmdNo = 2 Then
             WCLCom.ComMsgCheck = True
 
-            ' The item code read in phase 2 depends on PRSRD and WCLVer.
+            ' The item code read in phase 2 depends on PRSRD, WCLVer and, for version 3, WCLRev.
             If PRSRD = 1655 Then
                 kCode = "0990"
             Else
@@ -858,7 +858,7 @@ Public Class ComCheck
                     Case "2"
                         kCode = "0923"
                     Case "3"
-                        kCode = Val("&H" & Right(WCLVer, 2))
+                        kCode = Val("&H" & Right(WCLRev, 2))
                         If kCode = 0 Or kCode = 1 Or kCode = 2 Then
                             kCode = "0976"
                         ElseIf kCode = 4 Or kCode = 5 Then
@@ -971,6 +971,7 @@ Public Class ComCheck
         End Try
         OCK.GetOK = 通信ErrMk(OCK.strRecv)
         If OCK.GetOK = Ecst._OK Then
+            ComStat = ComStat And &HFFFFFFBF
             If RDChk AndAlso iKmk <> 139 Then
                 Try
                     OCK.strRecv = Sendcomm.SendDT(OCK.Sdt.strAdr, OCK.Sdt.strSub, OCK.Sdt.strCommand.Read, OCK.Sdt.strKoumoku, "", 1, OCK.Sdt.strDatanum)
@@ -993,7 +994,6 @@ Public Class ComCheck
                 End If
             End If
             一項設定 = True
-            ComStat = ComStat And &HFFFFFFBF
         ElseIf OCK.GetOK >= 1 Then
             Dim sMsg As String = Nothing
             Dim Custegs As String = Nothing
@@ -1061,8 +1061,8 @@ Public Class ComCheck
 
     ''' <summary>
     ''' Maps a raw reply to a result code for the protocol now selected. 0 is success, 6 is no
-    ''' reply, 99 is an unknown header, and anything else is an Ecst error kind. USBPWRChk tests
-    ''' for 0 directly.
+    ''' reply, 99 is an unknown header or error code, and anything else is an Ecst error kind.
+    ''' USBPWRChk tests for 0 directly.
     ''' </summary>
     Friend Function 通信ErrMk(ByVal RecDT As String) As Integer
         Dim sCode, sHead As String
@@ -1079,8 +1079,8 @@ Public Class ComCheck
                     Case Chr(&H15)
                         sCode = RecDT.Substring(2, 1)
                         ' Choose is 1-based, so NAK code "1" gives _非存在機能 and "5" gives
-                        ' _キー操作中.
-                        Return Choose(CShort(sCode), Ecst._非存在機能, Ecst._非存在項目, Ecst._設定範囲外, Ecst._設定できない, Ecst._キー操作中)
+                        ' _キー操作中. Choose gives Nothing for any other code, which is 99.
+                        Return If(Choose(CShort(sCode), Ecst._非存在機能, Ecst._非存在項目, Ecst._設定範囲外, Ecst._設定できない, Ecst._キー操作中), 99)
                     Case Else
                         Return 99
                 End Select
@@ -1100,9 +1100,9 @@ Public Class ComCheck
                         ' Each two-character exception code sits at an even offset in sErrTbl,
                         ' so (IndexOf + 2) / 2 gives its 1-based position for Choose. For
                         ' example, "01" at offset 0 gives 1, "03" at offset 4 gives 3 and "12"
-                        ' at offset 8 gives 5.
+                        ' at offset 8 gives 5. A code not in the table gives Nothing, which is 99.
                         iPos = (sErrTbl.IndexOf(sCode) + 2) / 2
-                        Return Choose(iPos, Ecst._非存在機能, Ecst._非存在項目, Ecst._設定範囲外, Ecst._設定できない, Ecst._キー操作中)
+                        Return If(Choose(iPos, Ecst._非存在機能, Ecst._非存在項目, Ecst._設定範囲外, Ecst._設定できない, Ecst._キー操作中), 99)
                     Case Else
                         Return 99
                 End Select
@@ -1118,7 +1118,7 @@ Public Class ComCheck
                     Case "83", "86"
                         sCode = RecDT.Substring(4, 2)
                         iPos = (sErrTbl.IndexOf(sCode) + 2) / 2
-                        Return Choose(iPos, Ecst._非存在機能, Ecst._非存在項目, Ecst._設定範囲外, Ecst._設定できない, Ecst._キー操作中)
+                        Return If(Choose(iPos, Ecst._非存在機能, Ecst._非存在項目, Ecst._設定範囲外, Ecst._設定できない, Ecst._キー操作中), 99)
                     Case Else
                         Return 99
                 End Select

@@ -21,7 +21,7 @@ Public Class MBox
         Select Case icon
             Case MessageBoxIcon.Error
                 img = My.Resources._Error
-            Case MessageBoxIcon.Question
+            Case MessageBoxIcon.Question, MessageBoxIcon.Information
                 img = My.Resources.INFO
             Case MessageBoxIcon.Warning
                 img = My.Resources.warning
@@ -42,6 +42,9 @@ Public Class MBox
         gr.DrawString(Mess, stringFont, Brushes.Black, 0, 0)
         'MeasureStringメソッドは、文字列を描画するのに必要な大きさを返す
         strSize = gr.MeasureString(Mess, stringFont, 1050, sf)
+        sf.Dispose()
+        stringFont.Dispose()
+        gr.Dispose()
         ' Example: with an icon and text measured 300 wide, Width = 90 + 300 + 30 + 20 = 440. Text
         ' is measured with a 1050 limit, so longer lines wrap.
         Me.Width = iLeft + strSize.Width + iRight + 20
@@ -149,10 +152,11 @@ Public Class MBox
 
         gr.DrawString(Mess, stringFont, Brushes.Black, r)
         If iLeft > 20 AndAlso img IsNot Nothing Then
-            picIcon.Image = img.Clone
+            picIcon.Image = img
         End If
 
 
+        sf.Dispose()
         stringFont.Dispose()
 
 

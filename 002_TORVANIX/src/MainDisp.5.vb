@@ -259,7 +259,7 @@ Partial Public Class MainDisp
 
         Finally
             '属性を「読み取り専用」に設定
-            System.IO.File.SetAttributes("WCLTrace.dat", System.IO.FileAttributes.ReadOnly)
+            If System.IO.File.Exists("WCLTrace.dat") Then System.IO.File.SetAttributes("WCLTrace.dat", System.IO.FileAttributes.ReadOnly)
         End Try
 
         Return

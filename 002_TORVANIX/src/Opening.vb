@@ -1,10 +1,10 @@
 Imports System.Windows.Forms
 Public Class Opening
   Dim i As UShort
-  Private Sub Opening_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+  Private Sub Opening_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Opening))
 
-    ' Closing while bit 2 is set, before the timer has hidden the splash, asks first.
+    ' Closing while bit 2 is set, before the timer has hidden the splash, asks first; No keeps it open.
     If (MonStat And 2) <> 0 Then
       Beep()
       Timer1.Enabled = False
@@ -19,6 +19,7 @@ Public Class Opening
         WCLCom = Nothing
         End
       Else
+        e.Cancel = True
         Timer1.Interval = 500
         Timer1.Enabled = True
       End If

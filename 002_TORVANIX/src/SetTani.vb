@@ -22,33 +22,22 @@ Public Class SetTani
                 Dim str As String = Nothing
                 Dim Count As Integer
                 ' Reaching the limit exactly also takes the trimming path; the text is cut to
-                ' MaxLength bytes.
+                ' the whole characters that fit in MaxLength bytes.
                 If Me.TextBox1.MaxLength <= ziStr.GetUpperBound(0) + 1 Then
                     'バイト長が制限文字数を超えている
-                    'バイト長分で文字列を取得
-                    str = System.Text.Encoding.Default.GetString(ziStr, 0, Me.TextBox1.MaxLength)
-                    '全角文字分減らす
+                    str = Me.TextBox1.Text
+                    ' Count adds up the bytes of each character until the next would pass the
+                    ' limit, so a double-byte character cut in half by it is dropped.
                     For i As Integer = 0 To str.Length - 1
-                        If System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(str.Substring(i, 1)) = 1 Then
-                            Count += 1
-                        End If
+                        If Count + System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(str.Substring(i, 1)) > Me.TextBox1.MaxLength Then Exit For
+                        Count += System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(str.Substring(i, 1))
                     Next
-
-                    ' An odd count of single-byte characters with the last kept byte above &H80 is
-                    ' taken as a double-byte character cut in half, so that byte is dropped.
-                    If Count Mod 2 <> 0 Then
-                        If ziStr(Me.TextBox1.MaxLength - 1) > &H80 Then
-                            Me.TextBox1.Text = System.Text.Encoding.Default.GetString(ziStr, 0, Me.TextBox1.MaxLength - 1)
-                        Else
-                            Me.TextBox1.Text = System.Text.Encoding.Default.GetString(ziStr, 0, Me.TextBox1.MaxLength)
-                        End If
-                    Else
-                        Me.TextBox1.Text = System.Text.Encoding.Default.GetString(ziStr, 0, Me.TextBox1.MaxLength)
-                    End If
+                    'バイト長分で文字列を取得
+                    Me.TextBox1.Text = System.Text.Encoding.GetEncoding("Shift_JIS").GetString(ziStr, 0, Count)
 
 
                 Else
-                    Me.TextBox1.Text = System.Text.Encoding.Default.GetString(ziStr, 0, ziStr.GetUpperBound(0) + 1)
+                    Me.TextBox1.Text = System.Text.Encoding.GetEncoding("Shift_JIS").GetString(ziStr, 0, ziStr.GetUpperBound(0) + 1)
                 End If
 
                 ' The trimmed text goes to the chart, ChartTTani and all three labels so they stay

@@ -736,6 +736,7 @@ Nexts:          Next
                     Application.DoEvents()
                     g1.DrawLine(MyPen, tX(J), tY(J), pX(J), pY(J))
                 Next
+                MyPen.Dispose()
 
 Nexts1:     Next
 
@@ -896,7 +897,8 @@ Nexts:          Next
 
     ''' <summary>
     ''' Reading gives the latest page. Writing moves the view to Value, capped at the latest page,
-    ''' and redraws the grid. ShowPage is updated before the guard is checked.
+    ''' and shows that page as the page buttons do. ShowPage is updated before the guard is
+    ''' checked.
     ''' </summary>
     Public Property Check() As Short
 
@@ -915,7 +917,7 @@ Nexts:          Next
             End If
             Application.DoEvents()
             GrpStat = GrpStat Or (2 ^ 5)
-            ZikuPaint()
+            ShowPageChange()
             GrpStat = GrpStat And Not B5
         End Set
 
@@ -923,8 +925,8 @@ Nexts:          Next
 
     ''' <summary>
     ''' The getter reports bit B3. Setting either value before Load raises SousaEr. Setting True
-    ''' also resets the counters, page labels and grid through Clear; setting False only clears B3
-    ''' and keeps the recorded pages.
+    ''' also resets the counters, page labels, page list and grid through Clear; setting False only
+    ''' clears B3 and keeps the recorded pages.
     ''' </summary>
     Public Property Start() As Boolean
 
@@ -978,6 +980,7 @@ Nexts:          Next
         NowPage = 0
         ShowPage = 0
         lblTimeMake(CShort(ShowPage))
+        cmbPgM_ReAdd()
         ZikuPaint()
 
     End Sub
@@ -1696,11 +1699,12 @@ Nexts:          Next
 
     ''' <summary>
     ''' Wipes the image to white and draws the grid, erasing any plotted lines. Its callers raise
-    ''' PaintImg afterwards with the page on view.
+    ''' PaintImg afterwards with the page on view. If another paint holds ObjBlock for 50 ms, this
+    ''' call draws nothing.
     ''' </summary>
     Private Sub ZikuPaint()
 
-        Threading.Monitor.TryEnter(ObjBlock, 50)
+        If Threading.Monitor.TryEnter(ObjBlock, 50) = False Then Exit Sub
         Dim g1 As Graphics = Graphics.FromImage(picBox_Image())
 
         g1.SmoothingMode = Graph.mPen.SmoothingMode

@@ -26,6 +26,8 @@ Public Class CommTests
 
             reply = comm.SendDT(OCK.Sdt.strAdr, OCK.Sdt.strSub, OCK.Sdt.strCommand.Write, "0102", "0007", 1, OCK.Sdt.strDatanum)
             Assert.Equal(CInt(Ecst._設定範囲外), comm.通信ErrMk(reply))
+            ' An error code outside the table (NAK code 6, Modbus 04 slave device failure) is no success.
+            Assert.NotEqual(CInt(Ecst._OK), comm.通信ErrMk(IIf(protocol = 0, Chr(&H15) & "%6", IIf(protocol = 2, ":05830474", "0583040132"))))
 
             reply = comm.SendDT(IIf(protocol = 0, Chr(&H20 + 6), "06"), OCK.Sdt.strSub, OCK.Sdt.strCommand.Read, "0101", "", 2, OCK.Sdt.strDatanum)
             Assert.Equal(6, comm.通信ErrMk(reply))

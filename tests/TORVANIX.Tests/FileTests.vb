@@ -46,6 +46,11 @@ Public Class FileTests
             Assert.False(disp.IsDisposed)
             Assert.True(disp.Visible)
             Assert.False(IO.File.Exists(chart))
+            ' An empty chart setting saves nothing, and with no file there is nothing to mark.
+            ChartLogSel = ""
+            disp.SaveChartDT()
+            Assert.False(IO.File.Exists(chart))
+            ChartLogSel = "63"
 
             ChartSH = "321"
             disp.Close()

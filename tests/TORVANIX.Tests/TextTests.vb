@@ -48,6 +48,11 @@ Public Class TextTests
             Assert.DoesNotContain(i, written)
         Next
         Assert.Contains(2, written) : Assert.Contains(158, written)
+        ' Item 60 is read and written once MINPBLK1 &H10 says the unit has it.
+        Assert.DoesNotContain(60, read)
+        MINPBLK1 = &H10
+        Assert.True(comm.UseKmkChk(60) AndAlso comm.UseKmkChk(60, 0, ComCheck.KmkR._全読, True))
+        MINPBLK1 = 0
         OckStat = 1
         Assert.False(comm.UseKmkChk(2, 0, ComCheck.KmkR._全読, True))
         Assert.True(comm.UseKmkChk(2, 0, ComCheck.KmkR._全読, False))

@@ -41,6 +41,53 @@ Public Class TraceTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A page the host chooses through Check is shown and drawn, a trace started again lists its
+    ''' pages anew, and a redraw while another thread's paint holds the chart leaves it alone.
+    ''' </summary>
+    <Fact>
+    Public Sub ThePagesOfTheChartFollowItsViewAndItsRun()
+        Dim disp As MainDisp = StartMain(Nothing)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Try
+            disp.TabControl1.SelectedTab = disp.TabPage3
+            disp.CmdTrace.PerformClick()
+            Dim pages As ComboBox = CType(GetType(uctChk).GetField("cmbPgM", flags).GetValue(disp.uct), ComboBox)
+            ' A full page: the next sample opens page 2, and the view follows it.
+            GetType(uctChk).GetField("TimerCt", flags).SetValue(disp.uct, disp.uct.Graph.mHani.長時 * 3600)
+            disp.uct.nValue("0") = "1,2,3,4,5,6"
+            Assert.Equal(New Integer() {1, 1, 2}, New Integer() {disp.uct.NowPg, disp.uct.ShowPg, pages.Items.Count})
+            UctPStat = 0
+            disp.uct.Check = 0
+            Assert.NotEqual(0, UctPStat And 1)
+            Assert.StartsWith(TORVANIX.My.Resources.Resources.uctmsg004 & "1 (0", pages.Text)
+
+            disp.CmdTrace.PerformClick()
+            disp.CmdTrace.PerformClick()
+            Assert.Equal(1, pages.Items.Count)
+
+            Dim gate As Object = GetType(uctChk).GetField("ObjBlock", flags).GetValue(disp.uct)
+            Dim held As New Threading.ManualResetEvent(False)
+            Dim release As New Threading.ManualResetEvent(False)
+            Dim painter As New Threading.Thread(Sub()
+                                                    SyncLock gate
+                                                        held.Set()
+                                                        release.WaitOne()
+                                                    End SyncLock
+                                                End Sub)
+            painter.Start()
+            held.WaitOne()
+            Try
+                disp.chkPaintArr(1).Checked = False
+            Finally
+                release.Set()
+                painter.Join()
+            End Try
+        Finally
+            StopMain(disp)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TheScaleIsCheckedAndItsSettingsComeBackAtTheNextStart()
         Dim disp As MainDisp = StartMain(Nothing)
@@ -62,6 +109,12 @@ Public Class TraceTests
             disp.CmdSh.PerformClick()
             disp.cmbSyosuten.SelectedIndex = 2
             disp.chkPaintArr(4).Checked = False
+            ' The unit is cut to whole characters of ten Shift-JIS bytes.
+            Dim unitDialog As New SetTani
+            unitDialog.TextBox1.Text = "aあいうえお"
+            unitDialog.Show()
+            unitDialog.OK.PerformClick()
+            Assert.Equal("aあいうえ", disp.lblGrpTani.Text)
             Assert.True(WaitFor(Function() disp.uct.Toubun = 8 AndAlso disp.uct.FullTime = 2))
             disp.SaveChartDT()
         Finally
@@ -69,7 +122,7 @@ Public Class TraceTests
         End Try
         disp = StartMain()
         Try
-            Assert.Equal(New String() {"8", "2", "300", "2", "47"}, New String() {ChartToubun, ChartFulltime, ChartSH, ChartSyousuten, ptSelect})
+            Assert.Equal(New String() {"8", "2", "300", "2", "47", "aあいうえ"}, New String() {ChartToubun, ChartFulltime, ChartSH, ChartSyousuten, ptSelect, ChartTTani})
             Assert.Equal(8, disp.uct.Toubun)
             Assert.Equal(300.0!, disp.uct.UpScale)
             Assert.Equal("8", disp.lblGrpDivV.Text)
