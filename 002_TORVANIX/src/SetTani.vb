@@ -29,8 +29,9 @@ Public Class SetTani
                     ' Count adds up the bytes of each character until the next would pass the
                     ' limit, so a double-byte character cut in half by it is dropped.
                     For i As Integer = 0 To str.Length - 1
-                        If Count + System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(str.Substring(i, 1)) > Me.TextBox1.MaxLength Then Exit For
-                        Count += System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(str.Substring(i, 1))
+                        Dim nByte As Integer = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(str.Substring(i, 1))
+                        If Count + nByte > Me.TextBox1.MaxLength Then Exit For
+                        Count += nByte
                     Next
                     'バイト長分で文字列を取得
                     Me.TextBox1.Text = System.Text.Encoding.GetEncoding("Shift_JIS").GetString(ziStr, 0, Count)
