@@ -538,7 +538,7 @@ Partial Public Class MainDisp
 
 
     Friend Sub DataShow()
-        'Show data (Hedar.DataRD)
+        'Show data (Header.DataRD)
         'Must use it after calling Make_Lbls, SETIT. MADE_CNF default
 
         'ユニット名チェック

@@ -49,10 +49,10 @@ Public Class SelectDisp
 
         lngSt = New Short() {0, 226, 254, 242, 0, 195, 246, 200, 220, 249, 0, 0, 0, 286, 270, 273, 231, 357, 284, 302, 425}
         OptWid = 250
-        SH = Hedar.OCK.SHI.上限設定
+        SH = Header.OCK.SHI.上限設定
         nCom = Val(txtnCom.Text)
         DataSD = Val(txtValue.Text)
-        ch = RollRight(Hedar.Com_Sbt(nCom) And &H1F00, 8)
+        ch = RollRight(Header.Com_Sbt(nCom) And &H1F00, 8)
         ' Type 4 reads its labels from the "srenge" series, every other type from "msg".
         Resnces = IIf(ch = 4, lbl(0), lbl(1))
         ' Label keys are the series name plus lngStart + index as three digits, e.g. "msg" with
@@ -61,11 +61,11 @@ Public Class SelectDisp
 
         Select Case nCom
             Case 5  'ﾋﾞｰｸ警報
-                If Hedar.OCK.PID1 <> Hedar.Ecst._設定できない Then
+                If Header.OCK.PID1 <> Header.Ecst._設定できない Then
                     lngStart = 244 'ﾋﾞｰｸ警報
                 End If
             Case 66  'ﾋﾞｰｸ警報
-                If Hedar.OCK.PID2 <> Hedar.Ecst._設定できない Then
+                If Header.OCK.PID2 <> Header.Ecst._設定できない Then
                     lngStart = 244 'ﾋﾞｰｸ警報
                 End If
             Case 22  'F4保持設定

@@ -114,7 +114,7 @@ Public Class uctChk
     End Structure
 
     ''' <summary>
-    ''' 長時 must be 1..24, which FullTime enforces, and 当分 1..20. 小数点 indexes Hedar.arrTen to pick
+    ''' 長時 must be 1..24, which FullTime enforces, and 当分 1..20. 小数点 indexes Header.arrTen to pick
     ''' the scale label format.
     ''' </summary>
     Structure HANI_SET
@@ -1203,11 +1203,11 @@ Nexts:          Next
                 .Location = New System.Drawing.Point(txtLeft, _
                                                      picY0 - (FontSize + 4) / 2 + (picY1 - picY0) * i / Graph.mHani.当分)
                 If i = 0 Then
-                    .Text = Format(Graph.mHani.上限, Hedar.arrTen(Graph.mHani.小数点))
+                    .Text = Format(Graph.mHani.上限, Header.arrTen(Graph.mHani.小数点))
                 ElseIf i = Graph.mHani.当分 Then
-                    .Text = Format(Graph.mHani.下限, Hedar.arrTen(Graph.mHani.小数点))
+                    .Text = Format(Graph.mHani.下限, Header.arrTen(Graph.mHani.小数点))
                 Else
-                    .Text = Format(Graph.mHani.上限 - ((Graph.mHani.上限 - Graph.mHani.下限) * i / Graph.mHani.当分), Hedar.arrTen(Graph.mHani.小数点))
+                    .Text = Format(Graph.mHani.上限 - ((Graph.mHani.上限 - Graph.mHani.下限) * i / Graph.mHani.当分), Header.arrTen(Graph.mHani.小数点))
                 End If
                 .Visible = True
             End With
@@ -1464,12 +1464,12 @@ Nexts:          Next
             lblTTani(i).Location = New System.Drawing.Point(txtLeft, _
                                                      picY0 - (FontSize + 4) / 2 + (picY1 - picY0) * i / Graph.mHani.当分)
             If i = 0 Then
-                lblTTanis_Text(Format(Graph.mHani.上限, Hedar.arrTen(Graph.mHani.小数点)), 0)
+                lblTTanis_Text(Format(Graph.mHani.上限, Header.arrTen(Graph.mHani.小数点)), 0)
             ElseIf i = Graph.mHani.当分 Then
-                lblTTanis_Text(Format(Graph.mHani.下限, Hedar.arrTen(Graph.mHani.小数点)), i)
+                lblTTanis_Text(Format(Graph.mHani.下限, Header.arrTen(Graph.mHani.小数点)), i)
             Else
                 lblTTanis_Text(Format(Graph.mHani.上限 - _
-                        ((Graph.mHani.上限 - Graph.mHani.下限) * i / Graph.mHani.当分), Hedar.arrTen(Graph.mHani.小数点)), i)
+                        ((Graph.mHani.上限 - Graph.mHani.下限) * i / Graph.mHani.当分), Header.arrTen(Graph.mHani.小数点)), i)
             End If
 
             lblTTani(i).Visible = True

@@ -11,7 +11,7 @@ Friend Module Program
     Friend Function StartMain() As MainDisp
         ' The status words start as in a new process.
         MonStat = 0 : ComStat = 0 : OckStat = 0 : MsgStat = 0 : UctPStat = 0 : CommState = CState.DOIDLE
-        Hedar.Main()
+        Header.Main()
         Return TORVANIX.My.MyProject.Forms.MainDisp
     End Function
 
