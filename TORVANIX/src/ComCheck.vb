@@ -398,15 +398,15 @@ Public Class ComCheck
     ''' </summary>
     Public Function OptionChk() As Boolean
         Dim nData As Short
-        Dim afk1 As Short
-        For afk1 = 155 To 156
-            OCK.Sdt.strKoumoku = Com_Kmk(afk1)
+        Dim iKmk As Short
+        For iKmk = 155 To 156
+            OCK.Sdt.strKoumoku = Com_Kmk(iKmk)
             OCK.strRecv = SendDT(OCK.Sdt.strAdr, OCK.Sdt.strSub, OCK.Sdt.strCommand.Read, OCK.Sdt.strKoumoku, "", 1, OCK.Sdt.strDatanum)
             OCK.GetOK = 通信ErrMk(OCK.strRecv)
             If OCK.GetOK = Ecst._OK Then
                 ComStat = ComStat And &HFFFFFFBF
                 nData = Val("&H" & WCLCom.GetNData(OCK.strRecv))
-                Select Case afk1
+                Select Case iKmk
                     Case 155
                         OPUSENew = nData
                     Case 156
@@ -996,7 +996,7 @@ Public Class ComCheck
             一項設定 = True
         ElseIf OCK.GetOK >= 1 Then
             Dim sMsg As String = Nothing
-            Dim Custegs As String = Nothing
+            Dim Ckoumoku As String = Nothing
             Dim Csyosai As String = Nothing
             ' Result codes map to resource messages starting at msg440. For example, result 1
             ' gives msg440 and result 3 gives msg442.
@@ -1006,17 +1006,17 @@ Public Class ComCheck
             If iKmk > 138 Then
                 If iKmk <= 157 OrElse iKmk >= 164 Then Exit Function
                 If (OckStat And &H800) <> 0 Then Exit Function
-                Custegs = My.Resources.msg453
+                Ckoumoku = My.Resources.msg453
                 With My.Resources.ResourceManager
                     Csyosai = .GetString("msg" & Format(nMsgNo, "000"))
                 End With
                 OckStat = OckStat Or &H800
             Else
-                Custegs = MainDisp.BtnSets(iKmk).Text
+                Ckoumoku = MainDisp.BtnSets(iKmk).Text
                 With My.Resources.ResourceManager
                     Csyosai = .GetString("msg" & Format(nMsgNo, "000"))
                 End With
-                sMsg = Custegs & " (" & Csyosai & ")"
+                sMsg = Ckoumoku & " (" & Csyosai & ")"
                 ' Items below 61 are labelled CH1, 61–119 CH2, and higher items both.
                 If iKmk < 61 Then
                     sMsg = "CH1: " & sMsg
@@ -1028,7 +1028,7 @@ Public Class ComCheck
                 ' Each failure adds six entries to rptWriteMsg: number, name, value sent as
                 ' text, label, detail and channel.
                 rptWriteMsg.Add(iKmk.ToString)
-                rptWriteMsg.Add(Custegs)
+                rptWriteMsg.Add(Ckoumoku)
                 rptWriteMsg.Add(MakeText(iKmk, CShort(Val("&H" & SendDT)), False))
                 rptWriteMsg.Add(MainDisp.LblTs(iKmk).Text)
                 rptWriteMsg.Add(Csyosai)
@@ -1268,7 +1268,7 @@ Public Class ComCheck
             Dim KmkKb As KmkR
             Dim sAns As String
             Dim nMsgNo As Short
-            Dim Custegs, Csyosai As String
+            Dim Ckoumoku, Csyosai As String
             Select Case sKmk
                 Case 22, 83
                     KmkKb = KmkR._入力読
@@ -1376,13 +1376,13 @@ Public Class ComCheck
                     If i > 138 Then
                         If i <= 157 OrElse i >= 164 Then Continue For
                         If (OckStat And &H800) <> 0 Then Continue For
-                        Custegs = My.Resources.msg453
+                        Ckoumoku = My.Resources.msg453
                         With My.Resources.ResourceManager
                             Csyosai = .GetString("msg" & Format(nMsgNo, "000"))
                         End With
                         OckStat = OckStat Or &H800
                     Else
-                        Custegs = MainDisp.BtnSets(i).Text
+                        Ckoumoku = MainDisp.BtnSets(i).Text
                         With My.Resources.ResourceManager
                             Csyosai = .GetString("msg" & Format(nMsgNo, "000"))
                         End With
@@ -1390,7 +1390,7 @@ Public Class ComCheck
                     ' Six entries per failed item go to rptReadMsg: number, name, a blank
                     ' value, the label (empty above 138), detail and channel.
                     rptReadMsg.Add(i.ToString)
-                    rptReadMsg.Add(Custegs)
+                    rptReadMsg.Add(Ckoumoku)
                     rptReadMsg.Add(" ")
                     If i < 139 Then
                         rptReadMsg.Add(MainDisp.LblTs(i).Text)
@@ -1560,7 +1560,7 @@ Public Class ComCheck
     ''' only its message appears when both are set. MonStat bit &amp;H10 is held during the
     ''' reads.
     ''' </summary>
-    Friend Function OckByzyChk() As Boolean
+    Friend Function OckBusyChk() As Boolean
         Dim cwarn As MBox
         Dim nForms As Short
         MonStat = MonStat Or &H10

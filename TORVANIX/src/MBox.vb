@@ -1,6 +1,6 @@
 Public Class MBox
     Private MsgIcon() As String = {"error.ico", "INFO.ICO", "warning.ico"}
-    Dim iLeft, iTop, mesLenght, iRight, iBottom, skm As Integer
+    Dim iLeft, iTop, iRight, iBottom, skm As Integer
     Dim strSize As SizeF
     Dim img As Image = Nothing
     Dim Mess As String = Nothing

@@ -543,7 +543,7 @@ Partial Public Class MainDisp
 
         'ユニット名チェック
         Dim ik As UShort
-        Dim strlength As Short
+        Dim nChannel As Short
         For ik = 1 To 138
             ' Items whose btnChk is False keep their old value and unit text.
             If btnChk(ik) = False Then GoTo NextCHGMAX
@@ -554,10 +554,10 @@ Partial Public Class MainDisp
                 Case 0
                     LblTs(ik).Text = ""
                 Case 1 '温・圧タイプ
-                    strlength = (Com_Sbt(ik) And &H6000)
+                    nChannel = (Com_Sbt(ik) And &H6000)
                     ' Only &H2000 (CH1) or &H4000 (CH2) sets a unit. 0 or both bits leave LblTs
                     ' unchanged.
-                    Select Case strlength
+                    Select Case nChannel
                         Case &H2000 'CHの設定がCH1を向く場合
                             Select Case OCK.UDS1.センサ
                                 ' Sensor codes outside these lists match no case and leave the

@@ -300,7 +300,7 @@ Partial Public Class MainDisp
     Public Sub Cmd_ONLINE_Click(ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles Cmd_ONLINE.Click
 
-        Dim nCOM As Integer
+        Dim nRound As Integer
         Dim nWork As Integer
 
         ' Bit &H8 set means the link is online, so this click switches it to standby.
@@ -331,8 +331,8 @@ Partial Public Class MainDisp
                 'ワーカースレッド使用可能数の取得　する
                 ThreadPool.GetAvailableThreads(nWork, MaxW)
 
-                nCOM += 1
-                If nCOM = 10 Then
+                nRound += 1
+                If nRound = 10 Then
                     Exit While
                 End If
             End While

@@ -37,13 +37,12 @@ Public Class SelectDisp
             Me.Close()
         End If
         Dim sExt() As String = New String(1) {"srenge", "msg"}
-        Dim lbl() As String = sExt
         Dim ch As Short
         Dim SH As Short
         Dim i, CHNo As Short
         Dim lngStart As Short
         Dim lngSt() As Short
-        Dim Resnces As String
+        Dim ResPrefix As String
         Dim Center As Integer
         Dim OptWid As UShort
 
@@ -54,7 +53,7 @@ Public Class SelectDisp
         DataSD = Val(txtValue.Text)
         ch = RollRight(Header.Com_Sbt(nCom) And &H1F00, 8)
         ' Type 4 reads its labels from the "srenge" series, every other type from "msg".
-        Resnces = IIf(ch = 4, lbl(0), lbl(1))
+        ResPrefix = IIf(ch = 4, sExt(0), sExt(1))
         ' Label keys are the series name plus lngStart + index as three digits, e.g. "msg" with
         ' start 226 and choice 2 gives "msg228".
         lngStart = lngSt(ch)
@@ -118,29 +117,29 @@ Public Class SelectDisp
                     Case 51, 112
                         If PRSRD = 1655 Then
                             If CHNo < 3 Then
-                                MyOpt(CHNo).Text = rm.GetString(Resnces & Format(lngStart + CHNo, "000"))
+                                MyOpt(CHNo).Text = rm.GetString(ResPrefix & Format(lngStart + CHNo, "000"))
                             Else
                                 ' Choices from 3 on continue from key 457, so choice 3 reads
                                 ' number 457; lngStart stays 457 for the later choices.
                                 lngStart = 457
-                                MyOpt(CHNo).Text = rm.GetString(Resnces & Format(lngStart + (CHNo - 3), "000"))
+                                MyOpt(CHNo).Text = rm.GetString(ResPrefix & Format(lngStart + (CHNo - 3), "000"))
                             End If
                         Else
-                            MyOpt(CHNo).Text = rm.GetString(Resnces & Format(lngStart + CHNo, "000"))
+                            MyOpt(CHNo).Text = rm.GetString(ResPrefix & Format(lngStart + CHNo, "000"))
                         End If
                     Case 52, 113
                         If PRSRD = 1655 Then
                             If CHNo < 7 Then
-                                MyOpt(CHNo).Text = rm.GetString(Resnces & Format(lngStart + CHNo, "000"))
+                                MyOpt(CHNo).Text = rm.GetString(ResPrefix & Format(lngStart + CHNo, "000"))
                             Else
                                 lngStart = 457
-                                MyOpt(CHNo).Text = rm.GetString(Resnces & Format(lngStart + (CHNo - 7), "000"))
+                                MyOpt(CHNo).Text = rm.GetString(ResPrefix & Format(lngStart + (CHNo - 7), "000"))
                             End If
                         Else
-                            MyOpt(CHNo).Text = rm.GetString(Resnces & Format(lngStart + CHNo, "000"))
+                            MyOpt(CHNo).Text = rm.GetString(ResPrefix & Format(lngStart + CHNo, "000"))
                         End If
                     Case Else
-                        MyOpt(CHNo).Text = rm.GetString(Resnces & Format(lngStart + CHNo, "000"))
+                        MyOpt(CHNo).Text = rm.GetString(ResPrefix & Format(lngStart + CHNo, "000"))
                 End Select
 
                 rm = Nothing

@@ -46,7 +46,7 @@ Public Class uctChk
     Public Delegate Function AddImgCallBack() As Image
     Public Delegate Sub AddTxtCallBack(ByVal text As String)
     Public Delegate Sub AddTxtCallBacks(ByVal text As String, ByVal Index As Integer)
-    Public Delegate Sub PicRefressCallBack()
+    Public Delegate Sub PicRefreshCallBack()
     Public Delegate Sub cmbAddNewCallBack()
 
     Public Enum AddPg
@@ -511,9 +511,9 @@ Public Class uctChk
         Return picBox.Image
     End Function
 
-    Private Sub picBox_Refress()
+    Private Sub picBox_Refresh()
         If picBox.InvokeRequired Then
-            Dim d As New PicRefressCallBack(AddressOf picBox_Refress)
+            Dim d As New PicRefreshCallBack(AddressOf picBox_Refresh)
             picBox.Invoke(d)
         Else
             picBox.Refresh()
@@ -742,7 +742,7 @@ Nexts1:     Next
 
             ' Drawing goes into the image object, so the picture box shows it only after a
             ' refresh.
-            picBox_Refress()
+            picBox_Refresh()
 
         Finally
 
@@ -850,7 +850,7 @@ Nexts1:     Next
 
                     g1.DrawLine(MyPen, XBase, YBase, XNow, YNow)
 Nexts:          Next
-                picBox_Refress()
+                picBox_Refresh()
             End If
         Finally
 
@@ -943,7 +943,7 @@ Nexts:          Next
                 Else
                     GrpStat = GrpStat And Not B3
                 End If
-                picBox_Refress()
+                picBox_Refresh()
             End If
         End Set
 
@@ -970,7 +970,7 @@ Nexts:          Next
     Private Sub GamenClr()
 
         ZikuPaint()
-        picBox_Refress()
+        picBox_Refresh()
 
     End Sub
 
@@ -1380,7 +1380,7 @@ Nexts:          Next
         End If
         lblName.BackColor = IIf(chkPaint.Checked, CType((Graph.mlblColor.ActiveColor), System.Drawing.Color), CType((Graph.mlblColor.UnactiveColor), System.Drawing.Color))
 
-        picBox_Refress()
+        picBox_Refresh()
 
     End Sub
 
@@ -1561,7 +1561,7 @@ Nexts:          Next
 
         RaiseEvent PaintImg(ShowPage, NowPage, Me.TabIndex, False)
 
-        picBox_Refress()
+        picBox_Refresh()
         Me.Refresh()
     End Sub
 
@@ -1638,10 +1638,10 @@ Nexts:          Next
     ''' </summary>
     Private Sub btnPgM_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        Dim agoadress As Integer
+        Dim OldPage As Integer
         Dim wKey As Double
 
-        agoadress = ShowPage
+        OldPage = ShowPage
 
         wKey = Val(sender.tabindex)
         Select Case wKey
@@ -1654,14 +1654,14 @@ Nexts:          Next
                 End If
             Case 1
                 ShowPage = Math.Max(0, ShowPage - 1)
-                If ShowPage = agoadress Then
+                If ShowPage = OldPage Then
                     Me.Refresh()
                     Exit Sub
                 End If
 
             Case 2
                 ShowPage = Math.Min(NowPage, ShowPage + 1)
-                If ShowPage = agoadress Then
+                If ShowPage = OldPage Then
                     Me.Refresh()
                     Exit Sub
                 End If
@@ -1938,7 +1938,7 @@ Nexts:          Next
         End If
 
         ShowPageChange()
-        picBox_Refress()
+        picBox_Refresh()
 
     End Sub
 End Class
