@@ -885,15 +885,15 @@ Public Class ComCheck
                 OCK.strRecv = SendDT(" ", " ", "a", kCode)
 
                 sw1 = 通信ErrMk(OCK.strRecv)
-                ' Result 4 sets OckStat bit &H400, which makes 通常読取 skip its reads until a
+                ' _設定できない sets OckStat bit &H400, which makes 通常読取 skip its reads until a
                 ' later check clears it.
-                If sw1 = 4 Then
+                If sw1 = Ecst._設定できない Then
                     OckStat = OckStat Or &H400
                     Exit Sub
                 Else
                     OckStat = OckStat And &HFFFFFBFF
                 End If
-                If sw1 = 0 Then
+                If sw1 = Ecst._OK Then
                     nData = Val("&H" & WCLCom.GetNData(OCK.strRecv))
 
                     ' Bit &H40 of the returned value sets or clears OckStat bit &H1. For
@@ -1062,7 +1062,6 @@ Public Class ComCheck
     ''' <summary>
     ''' Maps a raw reply to a result code for the protocol now selected. 0 is success, 6 is no
     ''' reply, 99 is an unknown header or error code, and anything else is an Ecst error kind.
-    ''' USBPWRChk tests for 0 directly.
     ''' </summary>
     Friend Function 通信ErrMk(ByVal RecDT As String) As Integer
         Dim sCode, sHead As String
@@ -1164,10 +1163,10 @@ Public Class ComCheck
                             Continue For
                     End Select
                 Loop
-                ' AdrNo + 1 ends the list. The bar is set to 169, and item 139 is written with
+                ' AdrNo + 1 ends the list. The bar is set to AdrNo, and item 139 is written with
                 ' "0001" without a read-back.
                 If i = AdrNo + 1 Then
-                    RaiseEvent AllRdPrg(169)
+                    RaiseEvent AllRdPrg(AdrNo)
                     Call 一項設定(139, "0001", True)
                     MonStat = MonStat And &HFFFFFFDF
                     Exit Sub
@@ -1188,9 +1187,9 @@ Public Class ComCheck
                 icnt = icnt + 1
             Next
         Catch ex As Exception
-            ' Any unexpected error ends the batch with the bar at 169 and ComStat bit &H200
+            ' Any unexpected error ends the batch with the bar at AdrNo and ComStat bit &H200
             ' set.
-            RaiseEvent AllRdPrg(169)
+            RaiseEvent AllRdPrg(AdrNo)
             ComStat = ComStat Or &H200
         Finally
             ' However the loop ends, MonStat bit &H20 and OckStat bit &H800 are cleared so the
@@ -1307,7 +1306,7 @@ Public Class ComCheck
                 Case Else
                     KmkKb = KmkR._OneKmk
             End Select
-            For i = 1 To 169
+            For i = 1 To AdrNo
                 Application.DoEvents()
                 ' Changing i here skips rejected items. The For still adds one after the body,
                 ' so the next item checked is the one after this i.
@@ -1315,7 +1314,7 @@ Public Class ComCheck
                     i = i + 1
                 Loop
                 If i = AdrNo + 1 Then
-                    RaiseEvent AllRdPrg(169)
+                    RaiseEvent AllRdPrg(AdrNo)
                     ' Masking with &H9000 and comparing to &H8000 means bit &H8000 is set and
                     ' bit &H1000 is clear. For example, status &H8000 matches and &H9000 does
                     ' not. On a match, item 139 is written with "0001".
@@ -1333,7 +1332,7 @@ Public Class ComCheck
                         MonStat = MonStat And &HFFFFFFF7
                         sAns = MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
                         Monitor_Idle()
-                        RaiseEvent AllRdPrg(169)
+                        RaiseEvent AllRdPrg(AdrNo)
                         ComStat = ComStat Or &H100
                         ' After error 8018 or 8021 the loop stops, but the item-139 check
                         ' after it still runs.
@@ -1415,7 +1414,7 @@ Public Class ComCheck
                 Call 一項設定(139, "0001", True)
             End If
         Catch ex As Exception
-            RaiseEvent AllRdPrg(169)
+            RaiseEvent AllRdPrg(AdrNo)
             ComStat = ComStat Or &H100
         Finally
             MonStat = MonStat And &HFFFFFFEF

@@ -444,7 +444,7 @@ Partial Public Class MainDisp
     ''' </summary>
     Friend Sub PagePaint()
         UctPStat = UctPStat And Not 1
-        If (uct.GrpStat And 1) = 0 Then Exit Sub
+        If (uct.GrpStat And uctChk.B0) = 0 Then Exit Sub
         Dim nHalf As Integer = 1800 * uct.Graph.mHani.長時
         Dim nPage As Integer = uct.ShowPg
         Dim sLines As New List(Of String())

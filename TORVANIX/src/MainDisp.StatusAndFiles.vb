@@ -376,7 +376,7 @@ Partial Public Class MainDisp
         ' The file layout is fixed by position: 170 DataRD lines (0 to 169), six chart settings, 6
         ' colours, 2 ChartSyn values, then ptSelect, ChartLogTime and ChartLogSel, 187 lines in
         ' all. Any reader must take them in exactly this order.
-        For i2 As Integer = 0 To 169
+        For i2 As Integer = 0 To AdrNo
             TmpBuilder.Append(DataRD(i2))
             TmpBuilder.Append(vbCrLf)
         Next
