@@ -46,10 +46,8 @@ Public Class ComCheck
     ''' tries. Returns True only when the reply decodes as OK.
     ''' </summary>
     Friend Function SetComChk() As Boolean
-        Dim sAns As String
         WCLCom.ComMsgCheck = True
         WCLCom.PortClose()
-        Dim bChk As Boolean = False
         If WCLCom.PortOpen Then
             Try
                 OCK.strRecv = SendDT(OCK.Sdt.strAdr, OCK.Sdt.strSub, OCK.Sdt.strCommand.Read, "0000", "", 2, OCK.Sdt.strDatanum)
@@ -59,7 +57,7 @@ Public Class ComCheck
                 If Err.Number = 8018 OrElse Err.Number = 8021 Then
                     Beep()
                     MonStat = MonStat And &HFFFFFFF7
-                    sAns = MsgBox(My.Resources.msg005 & vbCrLf & My.Resources.msg007, MsgBoxStyle.Critical, My.Resources.mbox008)
+                    MsgBox(My.Resources.msg005 & vbCrLf & My.Resources.msg007, MsgBoxStyle.Critical, My.Resources.mbox008)
                     Monitor_Idle()
                 Else
                     ComStat = ComStat And &HFFFFFFFE
@@ -76,7 +74,7 @@ Public Class ComCheck
         Else
             ComStat = ComStat And &HFFFFFFFE
         End If
-        Return bChk
+        Return False
     End Function
 
     ''' <summary>
@@ -85,7 +83,6 @@ Public Class ComCheck
     ''' starts with ACK.
     ''' </summary>
     Public Function ComChk_NonC5() As Boolean
-        Dim sAns As String
         WCLCom.SelectProtocol = 0
         WCLCom.BaudRate = "9600"
         WCLCom.Pality = "EVEN"
@@ -115,7 +112,7 @@ Public Class ComCheck
                         If Err.Number = 8018 OrElse Err.Number = 8021 Then
                             Beep()
                             MonStat = MonStat And &HFFFFFFF7
-                            sAns = MsgBox(My.Resources.msg005 & vbCrLf & My.Resources.msg007, MsgBoxStyle.Critical, My.Resources.mbox008)
+                            MsgBox(My.Resources.msg005 & vbCrLf & My.Resources.msg007, MsgBoxStyle.Critical, My.Resources.mbox008)
                             Monitor_Idle()
                         Else
                             ComStat = ComStat And &HFFFFFFFE
@@ -159,7 +156,6 @@ Public Class ComCheck
         Dim sPort As String
         Dim iPort, iBit, iProt, iSpeed, iStop As Short
         Dim sProtocol As String = ""
-        Dim sAns As String
         ' A short timeout and no send wait keep the scan fast. The values from OCK.Com are put
         ' back when a unit is found or the scan is cancelled.
         WCLCom.TimeOut = 200
@@ -272,7 +268,7 @@ Public Class ComCheck
                                             If Err.Number = 8018 OrElse Err.Number = 8021 Then
                                                 Beep()
                                                 MonStat = MonStat And &HFFFFFFF7
-                                                sAns = MsgBox(My.Resources.msg005 & vbCrLf & My.Resources.msg007, MsgBoxStyle.Critical, My.Resources.mbox008)
+                                                MsgBox(My.Resources.msg005 & vbCrLf & My.Resources.msg007, MsgBoxStyle.Critical, My.Resources.mbox008)
                                                 Monitor_Idle()
                                             Else
                                                 ComStat = ComStat And &HFFFFFFFE
@@ -338,7 +334,6 @@ Public Class ComCheck
     Public Function SendDT(ByVal sAdr As String, ByVal sSub As String, ByVal sCmd As String, ByVal sKmk As String, _
                            Optional ByVal sData As String = "", Optional ByVal Rtry As Short = 1, _
                            Optional ByVal Dtnum As String = "", Optional ByVal Bnum As String = "") As String
-        Dim sAns As String
         ' Only one exchange runs at a time. If the lock is not free within 100 ms, nothing is
         ' sent: RDFail is set and "" is returned, so callers can tell a busy port from a
         ' failed reply.
@@ -373,7 +368,7 @@ Public Class ComCheck
                 If Err.Number = 8021 Then
                     Beep()
                     MonStat = MonStat And &HFFFFFFF7
-                    sAns = MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
+                    MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
                     Monitor_Idle()
                 Else
                     ComStat = ComStat And &HFFFFFFFE
@@ -942,7 +937,6 @@ Public Class ComCheck
     ''' case sets ComStat bit &amp;H40.
     ''' </summary>
     Friend Function 一項設定(ByVal iKmk As Short, ByVal SendDT As String, Optional ByVal RDChk As Boolean = True) As Boolean
-        Dim sAns As String
         一項設定 = False
         ' Items 22 and 83 get an 800 ms timeout for the write. The Finally restores the
         ' configured value.
@@ -958,7 +952,7 @@ Public Class ComCheck
             If Err.Number = 8018 OrElse Err.Number = 8021 Then
                 Beep()
                 MonStat = MonStat And &HFFFFFFF7
-                sAns = MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
+                MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
                 Monitor_Idle()
             Else
                 ComStat = ComStat And &HFFFFFFFE
@@ -979,7 +973,7 @@ Public Class ComCheck
                     If Err.Number = 8018 OrElse Err.Number = 8021 Then
                         Beep()
                         MonStat = MonStat And &HFFFFFFF7
-                        sAns = MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
+                        MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
                         Monitor_Idle()
                     Else
                         ComStat = ComStat And &HFFFFFFFE
@@ -1204,7 +1198,6 @@ Public Class ComCheck
     ''' failed reply sets DataKB and ComStat bit &amp;H40.
     ''' </summary>
     Friend Sub OneKmkRD(ByVal ikmk As Short)
-        Dim sAns As String
         OCK.Sdt.strKoumoku = Com_Kmk(ikmk)
         Try
             OCK.strRecv = Sendcomm.SendDT(OCK.Sdt.strAdr, OCK.Sdt.strSub, OCK.Sdt.strCommand.Read, OCK.Sdt.strKoumoku, "", 1, OCK.Sdt.strDatanum)
@@ -1212,7 +1205,7 @@ Public Class ComCheck
             If Err.Number = 8018 OrElse Err.Number = 8021 Then
                 Beep()
                 MonStat = MonStat And &HFFFFFFF7
-                sAns = MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
+                MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
                 Monitor_Idle()
             Else
                 ComStat = ComStat And &HFFFFFFFE
@@ -1265,7 +1258,6 @@ Public Class ComCheck
         Try
             Dim i As Short
             Dim KmkKb As KmkR
-            Dim sAns As String
             Dim nMsgNo As Short
             Dim Ckoumoku, Csyosai As String
             Select Case sKmk
@@ -1330,7 +1322,7 @@ Public Class ComCheck
                     If Err.Number = 8018 OrElse Err.Number = 8021 Then
                         Beep()
                         MonStat = MonStat And &HFFFFFFF7
-                        sAns = MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
+                        MsgBox(My.Resources.msg005, MsgBoxStyle.Critical, My.Resources.mbox008)
                         Monitor_Idle()
                         RaiseEvent AllRdPrg(AdrNo)
                         ComStat = ComStat Or &H100

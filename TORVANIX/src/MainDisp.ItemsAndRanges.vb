@@ -644,8 +644,6 @@ NextCHGMAX: Next
     ''' and the alarm type. Returns the low and high limits formatted with strTen.
     ''' </summary>
     Private Function KeihouHaniChk(ByVal Channel As Short, ByVal nCom As Short, ByVal iTen As Short, ByVal strTen As String) As String       '警報設定範囲の通信用データを送信する
-        Dim strRtn As String
-
         Dim Input As Short
         Dim iTenti As Short
         Dim AlNum As Short
@@ -753,9 +751,7 @@ NextCHGMAX: Next
         OCK.SHI.上限設定 = ALL
 
         'データを返す
-        strRtn = Format(ININ, strTen) & " " & My.Resources.uctmsg005 & " " & Format(ALL, strTen)
-
-        KeihouHaniChk = strRtn
+        KeihouHaniChk = Format(ININ, strTen) & " " & My.Resources.uctmsg005 & " " & Format(ALL, strTen)
     End Function
     ''' <summary>
     ''' Range text of item nKmk for the setting dialogs, leaving the range in OCK.SHI. A choice item

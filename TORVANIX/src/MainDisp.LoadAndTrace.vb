@@ -646,7 +646,7 @@ Partial Public Class MainDisp
 
         ' Any nonzero masked value counts as True. The wide scale spans 110.0 percent over 1100
         ' steps, one step per 0.1, and the normal scale spans 100.0 over 1000 steps.
-        If (MSETTYPE And CUShort(&H100)) Then
+        If (MSETTYPE And &H100) Then
             Lbl_prgBar1_0.Text = "-5.0"
             Lbl_prgBar1_100.Text = "105.0"
             pgrMV1.Minimum = 0
@@ -657,7 +657,7 @@ Partial Public Class MainDisp
             pgrMV1.Minimum = 0
             pgrMV1.Maximum = 1000
         End If
-        If (MSETTYPE And CUShort(&H800)) Then
+        If (MSETTYPE And &H800) Then
             Lbl_prgBar2_0.Text = "-5.0"
             Lbl_prgBar2_100.Text = "105.0"
             pgrMV2.Minimum = 0
@@ -691,7 +691,7 @@ Partial Public Class MainDisp
                 chkPaintArr(0).Text = "PV"
                 chkPaintArr(1).Text = "SV"
             End If
-        ElseIf (MINPBLK1 And CUShort(&H1)) = 1 Then ' Ch1　制御ブロックあり
+        ElseIf (MINPBLK1 And &H1) = 1 Then ' Ch1　制御ブロックあり
             ' If several of bits 1 to 3 are set, the lowest one picks the name.
             If (MINPBLK1 And &H2I) = 2 Then
                 LblCH1_PV_name.Text = My.Resources.PVmsg002
@@ -710,24 +710,24 @@ Partial Public Class MainDisp
         End If
         ' This block runs after the one above and can overwrite the names of traces 0 and 1. The
         ' middle branch changes them only when MOUTBLK2 bit 1 is set.
-        If (MCNTBLK1 And CUShort(&H2)) <> 0 AndAlso                     '計算ブロック使用時
-                (MINPBLK1 And CUShort(&H10)) = 0 Then                   '入力ブロック設定なし
+        If (MCNTBLK1 And &H2) <> 0 AndAlso                     '計算ブロック使用時
+                (MINPBLK1 And &H10) = 0 Then                   '入力ブロック設定なし
             chkPaintArr.Item(0).Text = "PV" : chkPaintArr.Item(1).Text = "SV"
-        ElseIf (MINPBLK2 And CUShort(&H10)) = 0 AndAlso                 '入力ブロック設定なし
-                (MSETTYPE And CUShort(&H20)) = 0 AndAlso               'モータ乾留外
-                (MOPUSE_2 And CUShort(&H80)) = 0 Then                  'オーニ機能
-            If (MOUTBLK2 And CUShort(&H2)) <> 0 Then                    'Ch1 制御出力
+        ElseIf (MINPBLK2 And &H10) = 0 AndAlso                 '入力ブロック設定なし
+                (MSETTYPE And &H20) = 0 AndAlso               'モータ乾留外
+                (MOPUSE_2 And &H80) = 0 Then                  'オーニ機能
+            If (MOUTBLK2 And &H2) <> 0 Then                    'Ch1 制御出力
                 chkPaintArr(0).Text = "CH1 PV" : chkPaintArr(1).Text = "CH1 SV"
             End If
         Else                                        '入力ブロックなし
             chkPaintArr.Item(0).Text = "PV" : chkPaintArr.Item(1).Text = "SV"
         End If
-        If (MINPBLK2 And CUShort(&H1)) = 1 Then
-            If (MINPBLK2 And CUShort(&H2)) = 2 Then
+        If (MINPBLK2 And &H1) = 1 Then
+            If (MINPBLK2 And &H2) = 2 Then
                 LblCH2_PV_name.Text = My.Resources.PVmsg002
-            ElseIf (MINPBLK2 And CUShort(&H4)) = 4 Then
+            ElseIf (MINPBLK2 And &H4) = 4 Then
                 LblCH2_PV_name.Text = My.Resources.PVmsg003
-            ElseIf (MINPBLK2 And CUShort(&H8)) = 8 Then
+            ElseIf (MINPBLK2 And &H8) = 8 Then
                 LblCH2_PV_name.Text = My.Resources.PVmsg004
             End If
             chkPaintArr.Item(3).Text = LblCH2_PV_name.Text

@@ -75,10 +75,10 @@ Partial Public Class MainDisp
                     mgSet.txtValue.Text = (DataRD(BNumber)).ToString
                     mgSet.txtnCom.Text = BNumber.ToString()
                     ' The sign key is offered only when the lower limit is negative.
-                    mgSet.cmdSign.Enabled = CBool(IIf(OCK.SHI.下限設定 >= 0, False, True))
+                    mgSet.cmdSign.Enabled = OCK.SHI.下限設定 < 0
 
                     ' The decimal point key is offered only when 小数点設定用 is nonzero.
-                    mgSet.cmdTen.Enabled = CBool(IIf(OCK.SHI.小数点設定用 <> 0, True, False))
+                    mgSet.cmdTen.Enabled = OCK.SHI.小数点設定用 <> 0
 
                     '値入力ボックスをセレクト状態に
                     mgSet.txtSetDisp.Select()
@@ -272,12 +272,10 @@ Partial Public Class MainDisp
         ' Returns True only when the confirmation box is shown, which tells the caller to stop. A
         ' busy instrument (OckStat bit 0) gets a warning and False.
         If (MonStat And &H6000) <> 0 Then
-            Dim sData As String = Nothing
-
             '設定中の場合
             If (OckStat And &H1) = &H1 Then
                 '警告ダイアログ
-                sData = CStr(MsgBox(msg038 & ControlChars.CrLf & msg039, MsgBoxStyle.OkOnly, mbox008))
+                MsgBox(msg038 & ControlChars.CrLf & msg039, MsgBoxStyle.OkOnly, mbox008)
             Else
                 '個々設定画面を閉じる(防止のため)
                 Dim Kosuu As Short = CShort(My.Application.OpenForms.Count)
