@@ -556,8 +556,8 @@ Public Class uctChk
             Dim d As New cmbAddNewCallBack(AddressOf cmbPgM_ReAdd)
             Me.Invoke(d)
         Else
-            Dim zKanji1 As String
-            Dim zKanji2 As String
+            Dim sFrom As String
+            Dim sTo As String
             Dim WorkPnt As Integer
             cmbPgM.Items.Clear()
             cmbPgM.Text = ""
@@ -570,11 +570,11 @@ Public Class uctChk
             End If
             For I As Integer = 1 To NowPage
                 WorkPnt = I * 6 * 5 * Graph.mHani.長時
-                zKanji1 = WorkPnt.ToString
+                sFrom = WorkPnt.ToString
                 WorkPnt = (12 + I * 6) * 5 * Graph.mHani.長時
-                zKanji2 = WorkPnt.ToString
-                cmbPgM.Items.Add(My.Resources.uctmsg004 & Format(I + 1, "") & " (" & zKanji1 & lblYTaniN.Text & " " & _
-                My.Resources.uctmsg005 & " " & zKanji2 & lblYTaniN.Text & ")")
+                sTo = WorkPnt.ToString
+                cmbPgM.Items.Add(My.Resources.uctmsg004 & Format(I + 1, "") & " (" & sFrom & lblYTaniN.Text & " " & _
+                My.Resources.uctmsg005 & " " & sTo & lblYTaniN.Text & ")")
             Next
             cmbPgM.SelectedIndex = ShowPage
         End If
@@ -589,13 +589,13 @@ Public Class uctChk
     Public WriteOnly Property nValue(ByVal HData As String) As String
         Set(ByVal Value As String)
 
-            If (GrpStat And &H9) <> &H9 Then
+            If (GrpStat And (B0 Or B3)) <> (B0 Or B3) Then
                 Exit Property
             End If
 
             Dim wTimer As Integer
-            Dim zKanji1 As String
-            Dim zKanji2 As String
+            Dim sFrom As String
+            Dim sTo As String
 
             ' wTimer is half a page. A page holds 長時*3600 counts and each new page restarts at the
             ' half-way count, so consecutive pages overlap by half a page: page N covers N*1800*長時
@@ -624,11 +624,11 @@ Public Class uctChk
                         ' Combo text range for the new page in time-label units. Example: 長時 2,
                         ' NowPage 3 gives 180 to 300.
                         WorkPnt = NowPage * 6 * 5 * Graph.mHani.長時
-                        zKanji1 = WorkPnt.ToString
+                        sFrom = WorkPnt.ToString
                         WorkPnt = (12 + NowPage * 6) * 5 * Graph.mHani.長時
-                        zKanji2 = WorkPnt.ToString
-                        cmbPgM_AddText(My.Resources.uctmsg004 & Format(NowPage + 1, "") & " (" & zKanji1 & lblYTaniN.Text & " " & _
-                        My.Resources.uctmsg005 & " " & zKanji2 & lblYTaniN.Text & ")")
+                        sTo = WorkPnt.ToString
+                        cmbPgM_AddText(My.Resources.uctmsg004 & Format(NowPage + 1, "") & " (" & sFrom & lblYTaniN.Text & " " & _
+                        My.Resources.uctmsg005 & " " & sTo & lblYTaniN.Text & ")")
 
                         ' Labels and grid are redrawn only when the view is on the latest or the
                         ' previous page; otherwise only the combo entry is added.
@@ -868,7 +868,7 @@ Nexts:          Next
     ''' </summary>
     Private Function AddPage(ByVal NewPage As Short) As AddPg
 
-        If (GrpStat And &H9) <> &H9 Then
+        If (GrpStat And (B0 Or B3)) <> (B0 Or B3) Then
             Return AddPg._nonAdd
         End If
 
@@ -911,12 +911,12 @@ Nexts:          Next
             lblName.Text = CStr(ShowPage)
             ' B5 marks a redraw in progress. A write reentered through Application.DoEvents sees
             ' it, shows the marker text and returns.
-            If (GrpStat And (2 ^ 5)) Then
+            If (GrpStat And B5) Then
                 lblName.Text = "loi"
                 Exit Property
             End If
             Application.DoEvents()
-            GrpStat = GrpStat Or (2 ^ 5)
+            GrpStat = GrpStat Or B5
             ShowPageChange()
             GrpStat = GrpStat And Not B5
         End Set
@@ -931,14 +931,14 @@ Nexts:          Next
     Public Property Start() As Boolean
 
         Get
-            Return (GrpStat And (2 ^ 3)) = (2 ^ 3)
+            Return (GrpStat And B3) = B3
         End Get
         Set(ByVal Value As Boolean)
-            If (GrpStat And (2 ^ 0)) = 0 Then
+            If (GrpStat And B0) = 0 Then
                 RaiseEvent PaintError(ERRORNUM.SousaEr)
             Else
                 If Value = True Then
-                    GrpStat = GrpStat Or (2 ^ 3)
+                    GrpStat = GrpStat Or B3
                     Clear()
                 Else
                     GrpStat = GrpStat And Not B3
@@ -956,7 +956,7 @@ Nexts:          Next
     Public WriteOnly Property checkPaint() As Boolean
         Set(ByVal Value As Boolean)
 
-            If (GrpStat And (2 ^ 0)) = 0 Then
+            If (GrpStat And B0) = 0 Then
                 Exit Property
             End If
             chkPaint.Checked = Value
@@ -1010,7 +1010,7 @@ Nexts:          Next
             pnuRight = FontSize * 4
 
             ' Child controls exist only after Load, so their fonts are replaced only then.
-            If (GrpStat And (2 ^ 0)) = 0 Then
+            If (GrpStat And B0) = 0 Then
                 Exit Property
             End If
 
@@ -1368,7 +1368,7 @@ Nexts:          Next
 
         ' B0 is set only now, so property setters, Resize and ZikuReCal do no layout before this
         ' point.
-        GrpStat = GrpStat Or (2 ^ 0)
+        GrpStat = GrpStat Or B0
         ZikuPaint()
         Me.Refresh()
 
@@ -1419,7 +1419,7 @@ Nexts:          Next
     ''' </summary>
     Friend Sub ZikuReCal()
 
-        If (GrpStat And (2 ^ 0)) = 0 Then
+        If (GrpStat And B0) = 0 Then
             Exit Sub
         End If
 
@@ -1831,7 +1831,7 @@ Nexts:          Next
     ''' </summary>
     Private Sub uct1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
-        If (GrpStat And (2 ^ 0)) = 0 Then
+        If (GrpStat And B0) = 0 Then
             Exit Sub
         End If
 
